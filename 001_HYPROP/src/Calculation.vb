@@ -912,7 +912,7 @@ Public Class Calculation
     Public Shared Function GetDebugInfo(obj As Object) As String
         Dim Output As String
 
-        For Each Data In obj
+        For Each Data As Object In obj
             Output &= Data & ";"
         Next
 
@@ -925,7 +925,7 @@ Public Class Calculation
     Public Shared Function GetDebugInfo_more(obj As Object) As String
         Dim Output As String
 
-        For Each Data In obj
+        For Each Data As Object In obj
             Output &= Data & ";"
         Next
 

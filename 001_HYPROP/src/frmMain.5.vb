@@ -1,36 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents tabMain As System.Windows.Forms.TabControl
-    Friend WithEvents tabInformation As System.Windows.Forms.TabPage
-    Friend WithEvents tabMeasurements As System.Windows.Forms.TabPage
-    Friend WithEvents tabEvaluation As System.Windows.Forms.TabPage
-    Friend WithEvents tabFitting As System.Windows.Forms.TabPage
-    Friend WithEvents mnuDisplayRetentionFitting As System.Windows.Forms.ToolStripButton
-    Friend WithEvents mnuDisplayConductivityFitting As System.Windows.Forms.ToolStripButton
-    Friend WithEvents mnuDisplayKThetaFitting As System.Windows.Forms.ToolStripButton
-    Friend WithEvents spChartFirstFitting As System.Windows.Forms.SplitContainer
-    Friend WithEvents spChartSecondeFitting As System.Windows.Forms.SplitContainer
-    Friend WithEvents mnuFile1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFileSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ErrorProvider As System.Windows.Forms.ErrorProvider
-    Friend WithEvents KThetaResultCurve1 As Gigasoft.ProEssentials.Pesgo
-    Friend WithEvents FormatTensionGraph As Gigasoft.ProEssentials.Pesgo
-    Friend WithEvents FormatScalesGraph As Gigasoft.ProEssentials.Pesgo
-    Friend WithEvents mnuFile5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFile11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents KThetaResultCurve2 As Gigasoft.ProEssentials.Pesgo
-    Friend WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tooSaveAs As System.Windows.Forms.ToolStripButton
 
 #Region "Main - File Operations"
 
