@@ -158,7 +158,7 @@ Partial Public Class frmMain
         For i = 0 To hd.Tension.Length
             dgvTension.Rows.Add()
             dgvTension.Rows.Item(n).Cells(0).Value = hd.Tension.DateTime(i)
-            dgvTension.Rows.Item(n).Cells(1).Value = hd.Tension.Item(i)
+            dgvTension.Rows.Item(n).Cells(1).Value = hd.Tension(i)
             dgvTension.Rows.Item(n).Cells(2).Value = hd.Tension.TensionTop(i)
             dgvTension.Rows.Item(n).Cells(3).Value = hd.Tension.Temperature(i)
             If hd.AdditionalDatas IsNot Nothing AndAlso hd.AdditionalDatas.Value IsNot Nothing Then
@@ -212,12 +212,12 @@ Partial Public Class frmMain
                     FormatTensionGraph.PeData.Xii(4, n) = -99999
                     ' Every tension value drawn is multiplied by tuTensionUnit, so the chart
                     ' follows the selected unit while the table shows the raw values.
-                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension.Item(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(2, n) = hd.Tension.DateTime(i).ToOADate
                 Else
-                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension.Item(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(4, n) = hd.Tension.DateTime(i).ToOADate
-                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension.Item(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(2, n) = hd.Tension.DateTime(i).ToOADate
 
                 End If
@@ -238,10 +238,10 @@ Partial Public Class frmMain
                 If hd.StartMeasurement.ToOADate <= hd.Tension.DateTime(i).ToOADate And hd.StopCalculation.ToOADate > hd.Tension.DateTime(i).ToOADate Then ' Alle unterhalb der Line
                     FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(3, n) = hd.Tension.DateTime(i).ToOADate
-                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension.Item(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(2, n) = hd.Tension.DateTime(i).ToOADate
                 Else
-                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension.Item(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(4, n) = hd.Tension.DateTime(i).ToOADate
                     FormatTensionGraph.PeData.Y(5, n) = hd.Tension.TensionTop(i) * tuTensionUnit
                     FormatTensionGraph.PeData.Xii(5, n) = hd.Tension.DateTime(i).ToOADate
@@ -374,7 +374,7 @@ Partial Public Class frmMain
             Me.dgvWeight.Rows.Add()
             Me.dgvWeight.Rows.Item(n).Cells(0).Value = hd.Weight.DateTime(i)
             ' Cells hold text rounded to two decimals. For example, 12.346 becomes "12.35".
-            Me.dgvWeight.Rows.Item(n).Cells(1).Value = Format(hd.Weight.Item(i), "0.00")
+            Me.dgvWeight.Rows.Item(n).Cells(1).Value = Format(hd.Weight(i), "0.00")
             Me.dgvWeight.Rows.Item(n).Cells(2).Value = Format(hd.Weight.NetWeight(i), "0.00")
             Me.dgvWeight.Rows.Item(n).Cells(3).Value = Format(hd.Weight.DiffWeight(i), "0.00")
 

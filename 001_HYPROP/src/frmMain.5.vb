@@ -349,7 +349,7 @@ Partial Public Class frmMain
         Information_Read(Data)
     End Sub
 
-    Public Sub Main_SetUserRights(ByVal User As Access)
+    Public Sub SetUserAccess(ByVal User As Access)
         Information_SetUserRights(User)
     End Sub
 
