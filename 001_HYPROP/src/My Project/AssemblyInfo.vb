@@ -9,3 +9,4 @@ Imports System.Resources
 <Assembly: AssemblyVersion("3.0.0.0")>
 <Assembly: AssemblyFileVersion("3.0.0.0")>
 <Assembly: NeutralResourcesLanguage("en")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("HYPROP.Tests")>

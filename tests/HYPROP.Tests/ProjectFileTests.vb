@@ -1,0 +1,23 @@
+Imports HYPROP
+
+Public Class ProjectFileTests
+
+    <Fact>
+    Public Sub SampleSavedWithSaveBinaryReadsBackEqual()
+        Dim hd As New HypropData
+        hd.SampleName = "Ring 7"
+        hd.Tension.Length = 1
+        hd.Tension.DateTime(0) = #1/2/2024 10:00:00 AM#
+        hd.Tension(0) = 123.5F
+        Dim File As String = Path.Combine(Path.GetTempPath(), "roundtrip.bhdx")
+
+        Assert.True(HypropData.SaveBinary(File, hd))
+        Dim Back As HypropData = HypropData.LoadBinary(File)
+
+        Assert.Equal("Ring 7", Back.SampleName)
+        Assert.Equal(#1/2/2024 10:00:00 AM#, Back.Tension.DateTime(0))
+        Assert.Equal(123.5F, Back.Tension(0))
+        Assert.True(Back.IsSaved)
+    End Sub
+
+End Class
