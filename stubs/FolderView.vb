@@ -458,9 +458,32 @@ Namespace Global.LogicNP.FolderViewControl
                 Return IsExpanded
             End Get
             Set(ByVal value As Boolean)
-                If value Then Expand() Else Collapse()
+                If value Then
+                    Expand()
+                ElseIf HoldsTreeSelection() AndAlso mOwner.IsHandleCreated Then
+                    ' Collapsing would move the tree's selection here, in the middle of the
+                    ' selection under way; collapse once that is done.
+                    mOwner.BeginInvoke(New MethodInvoker(AddressOf CollapseUnlessSelectionInside))
+                Else
+                    Collapse()
+                End If
             End Set
         End Property
+
+        ' True when the tree's selected node lies below this node.
+        Private Function HoldsTreeSelection() As Boolean
+            If TreeView Is Nothing Then Return False
+            Dim n As TreeNode = TreeView.SelectedNode
+            While n IsNot Nothing
+                n = DirectCast(n, TreeNode).Parent
+                If n Is Me Then Return True
+            End While
+            Return False
+        End Function
+
+        Private Sub CollapseUnlessSelectionInside()
+            If Not HoldsTreeSelection() Then Collapse()
+        End Sub
 
         ''' <summary>Setting True selects the node, raising BeforeSelect and AfterSelect.</summary>
         Public Property Selected As Boolean
