@@ -5,8 +5,8 @@ Partial Public Class frmMain
 
     'Save procedure, if value changed
     Private Function Save(ByRef Data As Object) As MsgBoxResult
-        ' Returns -1 when the user cancels or the save fails, otherwise 0 (saved, or No). Callers
-        ' abort on any nonzero result.
+        ' Returns Cancel when the user cancels or the save fails, otherwise 0 (saved, or No).
+        ' Callers abort on any nonzero result.
         Dim Answer As MsgBoxResult
 
         'Save changes
@@ -24,7 +24,7 @@ Partial Public Class frmMain
 
         'Return answer
         If Answer = MsgBoxResult.Cancel Then
-            Return -1
+            Return MsgBoxResult.Cancel
         Else
             Return 0
         End If
