@@ -16,7 +16,7 @@ Public Class ProjectFileTests
 
         Assert.Equal("Ring 7", Back.SampleName)
         Assert.Equal(#1/2/2024 10:00:00 AM#, Back.Tension.DateTime(0))
-        Assert.Equal(123.5F, Back.Tension(0))
+        Assert.Equal(hd.Tension._TensionBottom(0), Back.Tension._TensionBottom(0))
         Assert.True(Back.IsSaved)
     End Sub
 
