@@ -454,14 +454,12 @@ Public Class Calculation
             ' the tension negated and divided by 0.981, so 98.1 becomes -100.
             DATA_P_1(i - StartIndex_Tension, 0) = t0_secs / (60 * 60 * 24)
             DATA_P_1(i - StartIndex_Tension, 1) = (Data.Tension(i) * -1) / 0.981
-            If UseBottomAirentryPoint = True Then
 
-                t0_secs = Data.Tension.DateTime(i).Subtract(t0).TotalMilliseconds / 1000
+            t0_secs = Data.Tension.DateTime(i).Subtract(t0).TotalMilliseconds / 1000
 
-                DATA_P_1_BP(i - StartIndex_Tension, 0) = t0_secs / (60 * 60 * 24)
-                DATA_P_1_BP(i - StartIndex_Tension, 1) = (Data.Tension(i) * -1) / 0.981
+            DATA_P_1_BP(i - StartIndex_Tension, 0) = t0_secs / (60 * 60 * 24)
+            DATA_P_1_BP(i - StartIndex_Tension, 1) = (Data.Tension(i) * -1) / 0.981
 
-            End If
         Next
         For i = StartIndex_Tension To StopIndex_Weight
             t0_secs = Data.Tension.DateTime(i).Subtract(t0).TotalMilliseconds / 1000
@@ -469,12 +467,10 @@ Public Class Calculation
             DATA_P_2(i - StartIndex_Tension, 0) = t0_secs / (60 * 60 * 24)
             DATA_P_2(i - StartIndex_Tension, 1) = (Data.Tension.TensionTop(i) * -1) / 0.981
 
-            If UseTopAirentryPoint = True Then
-                t0_secs = Data.Tension.DateTime(i).Subtract(t0).TotalMilliseconds / 1000
+            t0_secs = Data.Tension.DateTime(i).Subtract(t0).TotalMilliseconds / 1000
 
-                DATA_P_2_BP(i - StartIndex_Tension, 0) = t0_secs / (60 * 60 * 24)
-                DATA_P_2_BP(i - StartIndex_Tension, 1) = (Data.Tension.TensionTop(i) * -1) / 0.981
-            End If
+            DATA_P_2_BP(i - StartIndex_Tension, 0) = t0_secs / (60 * 60 * 24)
+            DATA_P_2_BP(i - StartIndex_Tension, 1) = (Data.Tension.TensionTop(i) * -1) / 0.981
         Next
 
         t0 = Data.Tension.DateTime(StartIndex_Tension)
