@@ -481,7 +481,7 @@ Partial Public Class frmMain
 
                         ReDim add(1, maindateitmp.Tension.Length)
 
-                        For k As Integer = 0 To tension
+                        For k As Integer = 0 To tftLength
                             add(0, k) = maindateitmp.AdditionalDatas.Value(0, k)
                             add(1, k) = maindateitmp.AdditionalDatas.Value(1, k)
 

@@ -122,7 +122,9 @@ Partial Public Class frmMain
                 For Each f As String In Files
 
                     'Export Data
-                    Import.OpenTVP(f, Data)
+                    ' A file that cannot be read is skipped, so the samples of the previous file
+                    ' are not written again.
+                    If Not Import.OpenTVP(f, Data) Then Continue For
 
                     'Export samples
                     For Each d In Data
@@ -284,8 +286,9 @@ Partial Public Class frmMain
 
                 'Write EVAK
                 If Not Data.EVAK_MAN Is Nothing Then
-                    For k = 0 To Data.EVAK_MAN.Length / 2 - 1
-                        OutputData &= Data.EVAK_MAN(k, 0) & vbTab & Data.EVAK_MAN(k, 1)
+                    ' EVAK_MAN has three columns (pF, log10 K, weight); pF and log10 K are written.
+                    For k = 0 To Data.EVAK_MAN.GetLength(0) - 1
+                        OutputData &= Data.EVAK_MAN(k, 0) & vbTab & Data.EVAK_MAN(k, 1) & vbTab
                     Next
                 End If
 

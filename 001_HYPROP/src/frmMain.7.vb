@@ -70,10 +70,11 @@ Partial Public Class frmMain
                                     Else
                                         ' The upper bound equals the current row count, so the new
                                         ' array has exactly one more row. For example, 3 rows give
-                                        ' Length 6 and nwData(3, 1), which is 4 rows; rows 0 to 2
-                                        ' are copied and the new point goes into row 3.
-                                        Dim nwData(binData.EVATH_MAN.Length / 2, 1) As Double
-                                        For i As Integer = 0 To binData.EVATH_MAN.Length / 2 - 1
+                                        ' nwData(3, 1), which is 4 rows; rows 0 to 2 are copied and
+                                        ' the new point goes into row 3. A loaded file holds a third
+                                        ' (weight) column, which is not copied.
+                                        Dim nwData(binData.EVATH_MAN.GetLength(0), 1) As Double
+                                        For i As Integer = 0 To binData.EVATH_MAN.GetLength(0) - 1
                                             nwData(i, 0) = binData.EVATH_MAN(i, 0)
                                             nwData(i, 1) = binData.EVATH_MAN(i, 1)
                                         Next
@@ -270,7 +271,9 @@ Partial Public Class frmMain
                         Dim binData As HypropData = HypropData.LoadBinary(itm)
                         For Each strLine As String In strLines
                             Dim info As New IO.FileInfo(itm)
-                            If info.Name = (Split(strLine, ";")(1) & info.Extension) Then
+                            ' A row with fewer than two fields, such as the empty line after the
+                            ' final line break, names no sample and is skipped.
+                            If Split(strLine, ";").Length > 1 AndAlso info.Name = (Split(strLine, ";")(1) & info.Extension) Then
 
                                 Try
                                     ' All existing notes are replaced by a 3 x 2 array, with the
@@ -318,7 +321,7 @@ Partial Public Class frmMain
                         Next
 
                         If blnAddRow = False Then
-                            strProtocol &= itm
+                            strProtocol &= itm & vbNewLine
                         End If
                     Next
 
