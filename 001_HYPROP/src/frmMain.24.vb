@@ -86,15 +86,21 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Runs on its own thread and pumps messages for frmWait there. The loop never exits by itself
-    ''' and ends only through ShowWaitForm.Abort.
+    ''' and ends only through ShowWaitForm.Abort; the Finally closes the form then (under Mono the
+    ''' window outlives its aborted thread).
     ''' </summary>
     Private Sub _ShowWaitForm()
         Dim w As New frmWait
         w.Show()
 
-        Do
-            Windows.Forms.Application.DoEvents()
-        Loop
+        Try
+            Do
+                Windows.Forms.Application.DoEvents()
+            Loop
+        Finally
+            w.Close()
+            w.Dispose()
+        End Try
 
     End Sub
 

@@ -335,6 +335,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub dgvRetention_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvRetention.CellBeginEdit, dgvConductivity.CellBeginEdit
+        ' Only the user edits. Mono starts editing the current cell of dgvRetention (EditOnEnter)
+        ' whenever rows are added, focused or not; DisplaySelectModel's Rows.Clear then ended that
+        ' edit after a fit, so CellEndEdit reset the fit just made, and the check box kept its
+        ' value of before the refresh and wrote it back later.
+        If Not CType(sender, DataGridView).ContainsFocus Then e.Cancel = True : Exit Sub
 
         ' edit conditions: Without If statement Cannot enter value if Parameter checkbox is set
         ' ------------------
