@@ -165,6 +165,9 @@ Namespace Global.Gigasoft.ProEssentials
             g.Legend.Border.IsVisible = False
             g.Legend.FontSpec.Size = 9 * f
 
+            ' ZedGraph draws the first curve of its list on top; the subsets are reversed at the end
+            ' so that each subset is drawn over the ones before it, its points over its line.
+            Dim firstData = g.CurveList.Count
             For s = 0 To PeData.Subsets - 1
                 Dim pts As New Z.PointPairList
                 Dim groups As New Dictionary(Of String, Z.PointPairList)
@@ -200,6 +203,7 @@ Namespace Global.Gigasoft.ProEssentials
                     StyleSymbol(c.Symbol, CType(CInt(parts(0)), Enums.PointType), col)
                 Next
             Next
+            g.CurveList.Reverse(firstData, g.CurveList.Count - firstData)
 
             ' Vertical line annotations with their text; a leading "|c" puts the text at the top,
             ' "|C" at the bottom of the line.

@@ -36,7 +36,9 @@ Partial Public Class frmMain
         For i = 0 To dgvModelSelection.Rows.Count - 1
             For iunt = 1 To 4
                 If dgvModelSelection.Rows(i).Cells(iunt).Tag = mModel.SelectedModel.Code Then
-                    dgvModelSelection.Rows(i).Cells(iunt).Value = True
+                    ' Written only when it changes: Mono raises CellValueChanged for an unchanged
+                    ' value too, and with the grid focused that handler refreshed again, without end.
+                    If dgvModelSelection.Rows(i).Cells(iunt).Value <> True Then dgvModelSelection.Rows(i).Cells(iunt).Value = True
                     blnModelSelection = True
                 Else
                     ' The flag is True only while an unselected cell is cleared; the selected cell
