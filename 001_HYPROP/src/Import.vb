@@ -1020,9 +1020,9 @@ Module Import
                 Select Case i
 
                     Case 0
-                        ' Unlike the weight file, an unparsable date does not stop the import; the
-                        ' row keeps DateTime.MinValue.
-                        DateTime.TryParse(CU, objTension.DateTime)
+                        ' "*" in a date is read as "-", as in the weight file. Unlike there, an
+                        ' unparsable date does not stop the import; the row keeps DateTime.MinValue.
+                        DateTime.TryParse(Replace(CU, "*", "-"), objTension.DateTime)
                     Case 1
                         objTension.TensionBottom = Replace(Replace(CU, ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator), ",", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     Case 2

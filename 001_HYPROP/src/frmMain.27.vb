@@ -306,7 +306,8 @@ Partial Public Class frmMain
         Try
             ' True only for a path that is already absolute and normalized, e.g. "a.txt" resolves
             ' against the current directory and gives False; invalid or empty paths throw and give
-            ' False.
+            ' False. Backslashes count as separators, as they do on Windows.
+            file = file.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
             Return (System.IO.Path.GetFullPath(file) = file)
         Catch
         End Try

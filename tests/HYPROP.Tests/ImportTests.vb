@@ -30,6 +30,20 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub CsvSetWithTheExportsStarDateSeparatorImportsItsTimes()
+        Dim FileName As String = Samples.WriteCsvSet(10)
+        For Each Part As String In {"_tension.csv", "_weight.csv"}
+            Dim Series As String = FileName.Replace("_Config.csv", Part)
+            File.WriteAllText(Series, File.ReadAllText(Series).Replace("-", "*"))
+        Next
+
+        Dim hd As HypropData = Import.OpenCSVSimple(FileName, ";"c)
+
+        Assert.Equal(Samples.Start.AddHours(9), hd.Tension.DateTime(9))
+        Assert.Equal(Samples.Start.AddHours(9), hd.Weight.DateTime(9))
+    End Sub
+
+    <Fact>
     Public Sub FitCsvTurnsPFIntoHeadAndPercentIntoFraction()
         Dim Base As String = Path.Combine(Path.GetTempPath(), "fit-" & Guid.NewGuid().ToString("N"))
         File.WriteAllLines(Base & "_retc.csv", {"pF;theta", "2;35", "3;20"})
