@@ -410,6 +410,7 @@ Public Class Charts
             .PeUserInterface.Menu.CustomMenuText(1) = My.Resources.UndoZoom
             .PeString.YAxisLabel = My.Resources.Weight + " [g]"
             .PeString.XAxisLabel = My.Resources.Time
+            .PeFunction.ReinitializeResetImage()
         End With
     End Sub
 
@@ -521,12 +522,13 @@ Public Class Charts
             .PeString.SubTitle = ""
             .PeUserInterface.Menu.CustomMenuText(0) = My.Resources.Print
             .PeString.XAxisLabel = My.Resources.Time
-            .PeString.SubsetLabels(0) = My.Resources.tensionbottom
-            .PeString.SubsetLabels(1) = My.Resources.tensiontop
-            .PeString.SubsetLabels(4 ) = My.Resources.AirEntryPoint + " " + My.Resources.Bottom
-            .PeString.SubsetLabels(5 ) = My.Resources.AirEntryPoint + " " + My.Resources.Top
+            .PeString.SubsetLabels(0) = My.Resources.AirEntryPoint + " " + My.Resources.Bottom
+            .PeString.SubsetLabels(1) = My.Resources.AirEntryPoint + " " + My.Resources.Top
+            .PeString.SubsetLabels(4 ) = My.Resources.tensionbottom
+            .PeString.SubsetLabels(5 ) = My.Resources.tensiontop
             .PeString.SubsetLabels(6 ) = My.Resources.ReducedDataPoints + " " + My.Resources.Bottom
             .PeString.SubsetLabels(7 ) = My.Resources.ReducedDataPoints + " " + My.Resources.Top
+            .PeFunction.ReinitializeResetImage()
         End With
     End Sub
 
@@ -679,6 +681,7 @@ Public Class Charts
             .PeString.XAxisLabel = My.Resources.VolumetricWaterContent
             .PeString.SubsetLabels(0) = My.Resources.KTheta
             .PeString.SubsetLabels(1) = My.Resources.KThetadata
+            .PeFunction.ReinitializeResetImage()
         End With
     End Sub
 

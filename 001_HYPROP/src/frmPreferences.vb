@@ -112,10 +112,10 @@ Public Class frmPreferences
         End If
 
         'Export chart size
-        nudWidth.Text = (Split(My.Settings.ExportSizeChart, ":"))(0)
+        nudWidth.Value = (Split(My.Settings.ExportSizeChart, ":"))(0)
         ' ExportSizeChart must be "width:height", e.g. "800:600" gives 800 and 600; without a
         ' colon index 1 is out of range.
-        nudHeight.Text = (Split(My.Settings.ExportSizeChart, ":"))(1)
+        nudHeight.Value = (Split(My.Settings.ExportSizeChart, ":"))(1)
     End Sub
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
 
