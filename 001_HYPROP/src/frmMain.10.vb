@@ -62,13 +62,15 @@ Partial Public Class frmMain
 
             'Messung
             FindCellWithWildcard(workbook, "<Start>", hd_hdi.StartCalcualtion)
-            ' Without the air entry point, the top cell takes the stop of calculation instead. The
-            ' bottom placeholder is still called with an empty string.
+            ' Without the air entry point, the top cell takes the stop of calculation instead, and its
+            ' label becomes "Stop", the label the Excel import reads a stop under. The bottom
+            ' placeholder is still called with an empty string.
             If hd_hdi.UseAirEntryPoint = True Then
                 FindCellWithWildcard(workbook, "<TensionTopAirEntryPoint>", hd_hdi.TensionTopBubblePoint)
                 FindCellWithWildcard(workbook, "<TensionBottomAirEntryPoint>", hd_hdi.TensionBottomBubblePoint)
             Else
                 FindCellWithWildcard(workbook, "<TensionTopAirEntryPoint>", hd_hdi.StopCalculation)
+                FindCellWithWildcard(workbook, "Tension top Air Entry Point", "Stop")
                 FindCellWithWildcard(workbook, "<TensionBottomAirEntryPoint>", "")
             End If
 
