@@ -600,8 +600,9 @@ Namespace Global.Gigasoft.ProEssentials
                 Me.owner = owner
             End Sub
             Public Sub PngToFile(width As Integer, height As Integer, path As String)
+                ' The file is written by GDI+, which takes no backslash as a separator off Windows.
                 Using bmp = owner.Render(width, height)
-                    bmp.Save(path, Imaging.ImageFormat.Png)
+                    bmp.Save(path.Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
                 End Using
             End Sub
         End Class
