@@ -57,7 +57,7 @@ Public Class Calculation
                 End If
             Next
             If Silent = False Then
-                MsgBox("No 'Stop Point Top' was found!")
+                MsgBox("No 'Stop Point Bottom' was found!")
             End If
         ElseIf StopCalculationBottom = Nothing And data.StopCalculationBottom <> Nothing AndAlso Silent = False Then
             MsgBox("No 'Stop Point Bottom' was found!")
@@ -103,7 +103,7 @@ Public Class Calculation
                     End If
                 Next
                 If Silent = False Then
-                    MsgBox("No 'Air Entry Point Bottom' was found!")
+                    MsgBox("No 'Air Entry Point Top' was found!")
                 End If
                 ' When the stop is not the last reading, the last tension timestamp replaces the
                 ' value set by the loop above.
@@ -123,7 +123,7 @@ Public Class Calculation
                     data.TensionTopBubblePoint = data.Tension.DateTime(data.Tension.DateTime.Length - 1)
                 End If
             ElseIf BubblePointTop = Nothing And data.TensionTopBubblePoint <> Nothing AndAlso Silent = False Then
-                MsgBox("No 'Air Entry Point Bottom' was found!")
+                MsgBox("No 'Air Entry Point Top' was found!")
             Else
                 data.TensionTopBubblePoint = BubblePointTop
             End If

@@ -388,7 +388,7 @@ Partial Public Class frmMain
                     ' The top air-entry marker may not move before its stop point. In that case
                     ' the beep is sounded and its line is put back at the stored time. Unlike
                     ' marker 4, the stop point is not moved.
-                    If hd.StopCalculationTop > hd.TensionTopBubblePoint Then
+                    If hd.StopCalculationTop > hd.Tension.DateTime(intRow) Then
                         Beep()
                         FormatTensionGraph.PeAnnotation.Line.XAxis(3) = hd.TensionTopBubblePoint.ToOADate()
                         FormatScalesGraph.PeAnnotation.Line.XAxis(3) = hd.TensionTopBubblePoint.ToOADate()
@@ -535,7 +535,7 @@ Partial Public Class frmMain
                 Case 2
                     hd.Tension.TensionTop(e.RowIndex) = CSng(CType(sender, DataGridView).Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
                 Case 3
-                    hd.Tension.TensionTop(e.RowIndex) = CSng(CType(sender, DataGridView).Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+                    hd.Tension.Temperature(e.RowIndex) = CSng(CType(sender, DataGridView).Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
             End Select
             TensionChart_Refresh(hd)
             hd.IsSaved = False

@@ -118,10 +118,12 @@ Partial Public Class frmMain
         ' refresh and the unsaved flag.
         Select Case cmsDatagridview.Tag.name
             Case "dgvTension"
+                hd.Tension.Add_element(cmsDatagridview.Tag.SelectedRows(0).Index + 2, {InsertRow(0), Single.NaN, Single.NaN, Single.NaN})
                 TensionChart_Refresh(hd)
                 hd.IsSaved = False
                 SaveStatusChanged(hd)
             Case "dgvWeight"
+                hd.Weight.Add_element(cmsDatagridview.Tag.SelectedRows(0).Index + 2, {InsertRow(0), Double.NaN})
                 WeightChart_Refresh(hd)
                 hd.IsSaved = False
                 SaveStatusChanged(hd)
@@ -152,7 +154,7 @@ Partial Public Class frmMain
                         TensionChart_Refresh(hd)
                         WeightChart_Refresh(hd)
                         hd.IsSaved = False
-                        dgvTension.CurrentCell = dgvTension.Rows(LastIndex).Cells(0)
+                        dgvTension.CurrentCell = dgvTension.Rows(Math.Min(LastIndex, dgvTension.RowCount - 1)).Cells(0)
                         SaveStatusChanged(hd)
                     Case "dgvWeight"
                         For Each row As DataGridViewRow In dgvWeight.SelectedRows
@@ -164,7 +166,7 @@ Partial Public Class frmMain
                         WeightTable_Refresh(hd)
                         WeightChart_Refresh(hd)
                         hd.IsSaved = False
-                        dgvWeight.CurrentCell = dgvWeight.Rows(LastIndex_Weight).Cells(0)
+                        dgvWeight.CurrentCell = dgvWeight.Rows(Math.Min(LastIndex_Weight, dgvWeight.RowCount - 1)).Cells(0)
                         SaveStatusChanged(hd)
                 End Select
             End If
@@ -186,7 +188,7 @@ Partial Public Class frmMain
                 TensionChart_Refresh(hd)
                 WeightChart_Refresh(hd)
                 hd.IsSaved = False
-                dgvTension.CurrentCell = dgvTension.Rows(LastIndex - 1).Cells(0)
+                dgvTension.CurrentCell = dgvTension.Rows(Math.Max(LastIndex - 1, 0)).Cells(0)
                 Measurement_OutOfDate(hd)
                 SaveStatusChanged(hd)
             Case "dgvWeight"
@@ -284,14 +286,14 @@ Partial Public Class frmMain
                         ' must be the grid stored in that Tag or grid and data drift apart.
                         Select Case cmsDatagridview.Tag.name
                             Case "dgvTension"
-                                hd.Tension.Add_element(actualrow, s)
+                                hd.Tension.Add_element(actualrow + 1, s)
                                 ' A pasted tension reading earlier than StartCalcualtion pulls
                                 ' the calculation start back to it; weight rows never move it.
                                 If CDate(s(0)) < hd.StartCalcualtion Then
                                     hd.StartCalcualtion = CDate(s(0))
                                 End If
                             Case "dgvWeight"
-                                hd.Weight.Add_element(actualrow, s)
+                                hd.Weight.Add_element(actualrow + 1, s)
 
                         End Select
                         actualrow = IIf(Before, actualrow, actualrow + 1)

@@ -207,6 +207,7 @@ Partial Public Class frmMain
         ElseIf rbXEVA.Checked Then
             hdTemp.method = 1
         End If
+        If blnIsChangedbyUser Then Measurement_OutOfDate(hd)
     End Sub
 
 

@@ -17,6 +17,13 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' The edit handlers mark unsaved data by enabling mnuSave; the title and the Save button follow.
+    ''' </summary>
+    Private Sub mnuSave_EnabledChanged(sender As Object, e As EventArgs) Handles mnuSave.EnabledChanged
+        SaveStatusChanged(LoadedData())
+    End Sub
+
+    ''' <summary>
     ''' Like Save, but for data without a file of its own: the file name is asked for. Returns
     ''' Cancel when the user cancels or the save fails.
     ''' </summary>

@@ -246,6 +246,7 @@ Partial Public Class frmMain
         txtWeightCorrection.Text = Data.Weight.WeightCorrection.ToString("0.00")
         txtBottomTensiometerCorrection.Text = Data.Tension.OffsetBottomCorrection.ToString("0.00")
         txtTopTensiometerCorrection.Text = Data.Tension.OffsetTopCorrection.ToString("0.00")
+        If Data.Method = 1 Then rbXEVA.Checked = True Else rbSimplifiedEvaporationMethode.Checked = True
 
         'Note
 
