@@ -45,6 +45,7 @@ Partial Public Class frmMain
         ' The placeholder new row is skipped because DataGridView does not allow removing the
         ' uncommitted new row.
         If fieldControl.CurrentRow.IsNewRow = False Then fieldControl.Rows.Remove(fieldControl.CurrentRow)
+        dgvNotes_CellValueChanged(fieldControl, Nothing)
 
     End Sub
 
@@ -61,6 +62,7 @@ Partial Public Class frmMain
         ' A blank row is inserted at the current row's index, so it appears above the selected
         ' row.
         fieldControl.Rows.Insert(fieldControl.CurrentRow.Index, New DataGridViewRow)
+        dgvNotes_CellValueChanged(fieldControl, Nothing)
     End Sub
 
     Private Sub tsmiDeleteContentRowNotes_Click(sender As Object, e As EventArgs) Handles tsmiDeleteContentRowNotes.Click
@@ -74,6 +76,7 @@ Partial Public Class frmMain
 
         ' This clears every row of the grid that opened the menu, not only the current row.
         fieldControl.Rows.Clear()
+        dgvNotes_CellValueChanged(fieldControl, Nothing)
 
     End Sub
 

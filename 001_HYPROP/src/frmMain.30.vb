@@ -629,7 +629,7 @@ Partial Public Class frmMain
         Dim hypdat As HypropData = hd
 
         ' This swaps the tension of each point with its top tension in place, including index
-        ' Length. hypdat and hd are the same object, and no chart is refreshed here.
+        ' Length. hypdat and hd are the same object.
         For i As Integer = 0 To hypdat.Tension.Length
             Dim temptension, tempvalue As Single
 
@@ -640,6 +640,7 @@ Partial Public Class frmMain
             hd.Tension(i) = temptension
 
         Next
+        Measurement_OutOfDate(hd)
     End Sub
 
 End Class
