@@ -126,10 +126,8 @@ Partial Public Class frmMain
         mnuSave.Enabled = True
         temp.Soilsamplering_Weight = txtSoilsamplering_Weight.Text
 
-        ' The error icons on the box and the tab are cleared as soon as a non-empty value is
-        ' accepted.
+        ' The error icon on the box is cleared as soon as a non-empty value is accepted.
         ErrorProvider.SetError(txtSoilsamplering_Weight, "")
-        ErrorProvider.SetError(tabInformation, "")
 
         Measurement_OutOfDate(hd)
       End If
