@@ -34,7 +34,7 @@ Partial Class frmMain
     Friend WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DummyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mnuExportMainInfos As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnuExportMainInfos As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cboTypOfSampleRing As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents gbModelDescription As System.Windows.Forms.GroupBox

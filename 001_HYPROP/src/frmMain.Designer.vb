@@ -422,7 +422,7 @@ Partial Class frmMain
         Me.mnuSoillab2 = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSoillabIteration = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMessdateien = New System.Windows.Forms.ToolStripMenuItem
-        Me.mnuExportMainInfos = New System.Windows.Forms.ToolStripTextBox
+        Me.mnuExportMainInfos = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExportAll = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMessdateienZusammenfügenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
