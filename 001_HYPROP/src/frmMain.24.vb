@@ -95,7 +95,12 @@ Partial Public Class frmMain
 
         Try
             Do
-                Windows.Forms.Application.DoEvents()
+                Try
+                    Windows.Forms.Application.DoEvents()
+                Catch ex As InvalidOperationException
+                    ' Mono: this thread also handles X events of the main thread's windows and
+                    ' can meet a list that thread is changing; unhandled, it ended the program.
+                End Try
             Loop
         Finally
             w.Close()

@@ -70,6 +70,13 @@ Partial Public Class frmMain
     Private Sub dgvModelSelection_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgvModelSelection.DataError
     End Sub
 
+    ' Mono starts editing the current cell of dgvRetention (EditOnEnter) whenever it moves, also
+    ' when rows are added without focus, and ends that edit when the rows are cleared. After a
+    ' fit, DisplaySelectModel's Rows.Clear so raised CellEndEdit, which reset the fit just made,
+    ' and the check box cell kept the value it had when the edit began and wrote it back later.
+    ' While this flag is set, no edit begins and CellEndEdit does nothing.
+    Private blnFillingParameterGrids As Boolean
+
     ''' <summary>
     ''' Fills both parameter grids from the model. The column layout is 0 fit flag, 1 name, 2 value,
     ''' 3 min, 4 max, 7 unit.
@@ -78,6 +85,7 @@ Partial Public Class frmMain
 
         Dim row As Integer
 
+        blnFillingParameterGrids = True
         dgvRetention.Rows.Clear()
 
         Dim i_column As Integer
@@ -159,6 +167,7 @@ Partial Public Class frmMain
         Next
 
         dgvConductivity.Refresh()
+        blnFillingParameterGrids = False
 
         gbModelDescription.Text = "Model: " & mSelectModel.k & "  Model Code: " & mSelectModel.Code
         lblModelDescription.Text = "Source: " & mSelectModel.Source(i_column) & vbCrLf & "Description: " & mSelectModel.Description(i_column)
@@ -335,11 +344,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub dgvRetention_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvRetention.CellBeginEdit, dgvConductivity.CellBeginEdit
-        ' Only the user edits. Mono starts editing the current cell of dgvRetention (EditOnEnter)
-        ' whenever rows are added, focused or not; DisplaySelectModel's Rows.Clear then ended that
-        ' edit after a fit, so CellEndEdit reset the fit just made, and the check box kept its
-        ' value of before the refresh and wrote it back later.
-        If Not CType(sender, DataGridView).ContainsFocus Then e.Cancel = True : Exit Sub
+        ' No edit starts while DisplaySelectModel fills the grids (see blnFillingParameterGrids).
+        If blnFillingParameterGrids Then e.Cancel = True : Exit Sub
 
         ' edit conditions: Without If statement Cannot enter value if Parameter checkbox is set
         ' ------------------
@@ -409,6 +415,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub dgvRetention_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRetention.CellEndEdit, dgvConductivity.CellEndEdit
+        If blnFillingParameterGrids Then Exit Sub
 
         Dim hdib As HypropDataBase
 
