@@ -38,7 +38,7 @@ Partial Public Class frmMain
                 If dgvModelSelection.Rows(i).Cells(iunt).Tag = mModel.SelectedModel.Code Then
                     ' Written only when it changes: Mono raises CellValueChanged for an unchanged
                     ' value too, and with the grid focused that handler refreshed again, without end.
-                    If dgvModelSelection.Rows(i).Cells(iunt).Value <> True Then dgvModelSelection.Rows(i).Cells(iunt).Value = True
+                    If Not True.Equals(dgvModelSelection.Rows(i).Cells(iunt).Value) Then dgvModelSelection.Rows(i).Cells(iunt).Value = True
                     blnModelSelection = True
                 Else
                     ' The flag is True only while an unselected cell is cleared; the selected cell

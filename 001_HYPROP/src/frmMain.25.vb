@@ -21,10 +21,15 @@ Partial Public Class frmMain
             dgvModelSelection.Rows(0).Cells(1).Tag = 4000
 
             ' Brooks-Corey has only one variant. Its other cells are replaced by text cells
-            ' holding "", which CellClick and CellPainting keep blank.
+            ' holding "", which CellClick and CellPainting keep blank. Mono's Cells(i) = ...
+            ' inserts the new cell in front of the old one instead of replacing it (the radio cell
+            ' kept showing, and Fredlund-Xing bi PDI lost its code); the old cell is taken out.
             dgvModelSelection.Rows(0).Cells(4) = New DataGridViewTextBoxCell()
+            If dgvModelSelection.Rows(0).Cells.Count > dgvModelSelection.ColumnCount Then dgvModelSelection.Rows(0).Cells.RemoveAt(5)
             dgvModelSelection.Rows(0).Cells(3) = New DataGridViewTextBoxCell()
+            If dgvModelSelection.Rows(0).Cells.Count > dgvModelSelection.ColumnCount Then dgvModelSelection.Rows(0).Cells.RemoveAt(4)
             dgvModelSelection.Rows(0).Cells(2) = New DataGridViewTextBoxCell()
+            If dgvModelSelection.Rows(0).Cells.Count > dgvModelSelection.ColumnCount Then dgvModelSelection.Rows(0).Cells.RemoveAt(3)
             dgvModelSelection.Rows(0).Cells(4).Value = ""
             dgvModelSelection.Rows(0).Cells(3).Value = ""
             dgvModelSelection.Rows(0).Cells(2).Value = ""
@@ -34,6 +39,7 @@ Partial Public Class frmMain
             dgvModelSelection.Rows(1).Cells(2).Tag = 6111
             dgvModelSelection.Rows(1).Cells(4).Tag = 6211
             dgvModelSelection.Rows(1).Cells(3) = New DataGridViewTextBoxCell()
+            If dgvModelSelection.Rows(1).Cells.Count > dgvModelSelection.ColumnCount Then dgvModelSelection.Rows(1).Cells.RemoveAt(4)
             dgvModelSelection.Rows(1).Cells(3).Value = ""
 
             .Add(New Object() {"Kosugi", False, False, False, False})
@@ -176,6 +182,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub dgvModelSelection_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvModelSelection.CellClick
+        ' A click focuses the grid, as CellValueChanged expects. Mono skips that when the form
+        ' still names the grid its active control (after a fit had moved the focus), and the
+        ' chosen model was then ignored.
+        dgvModelSelection.Focus()
 
         ' These cells have no model behind them: row 0 columns 2 to 4, and row 1 column 3. A click
         ' only re-blanks them and leaves the selection unchanged.
