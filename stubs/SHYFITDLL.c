@@ -12,9 +12,9 @@
  *   hundreds   1 unimodal, 2 bimodal (second mode weighted by w2)
  *   last two   00 capillary water only; 11 capillary plus non-capillary (adsorbed) water that
  *              reaches zero at h0 = 10^pF_dry, with a film conductivity part weighted by omega
- * Parameter order (IDs of ModelSelector): th_r, th_s, alpha|hm, n|sigma|lambda, [m],
- *   [w2, alpha2|hm2, n2|sigma2, [m2]], [pF_dry as head h0 in cm], [hr], Ks, tau, [omega].
- *   Code 5000 has no th_r.
+ * Parameter positions (IDs of ModelSelector): alpha|hm, n|sigma|lambda, th_r, th_s, Ks, tau,
+ *   pF_dry as head h0 in cm, then [w2, alpha2|hm2, n2|sigma2], [m], [m2], [hr], [omega]. Code 5000
+ *   has no th_r and the models without the 11 variant no pF_dry: their positions are unused.
  * Conductivity: Mualem, K = Ks * S^tau * (J(h)/J(0))^2 with J(h) = integral of dS/h from
  * saturation 0 to S(h); closed forms for van Genuchten m = 1-1/n, Kosugi and Brooks-Corey, a
  * numerical integral (log-spaced table) for van Genuchten m free and Fredlund-Xing. Bimodal:
@@ -40,7 +40,7 @@
  * Outputs: PARVEC (all parameters), HYDF (IN_ANZ_HYDF x 4: h cm rising over PFBOUNS, theta,
  * K cm/d, capacity -dtheta/dh 1/cm), PARUNCERT (IN_PARMAX x 3: 95 % lower, estimate, upper;
  * from the Jacobian, symmetric in the fitted (log or linear) scale), OUTKORR (correlation of
- * the fitted parameters in ID order), AUTFUNCUNCERT (101 x 7: pF, theta, theta 95 % low/high,
+ * the fitted parameters in the order of the parameter grids), AUTFUNCUNCERT (101 x 7: pF, theta, theta 95 % low/high,
  * log10 K, log10 K 95 % low/high; delta method), STATARR(15): RMSE_TH, RMSE_K, WSSQTH, WSSQK,
  * WSSQ, SSQTH, SSQK, RSQUARETH, RSQUAREK, ETH, EK (mean residual measured - model), AIC, AICc,
  * BIC, KIC (from the weighted SSQ, k = number of fitted parameters).
@@ -58,6 +58,7 @@
 typedef struct {
     int fam, modes, ext, np;
     int thr, ths, a[2], n[2], m[2], w2, h0, hr, ks, tau, om;
+    int grid[MAXP], ng; /* used positions in the order of the parameter grids */
 } Layout;
 
 typedef struct {
@@ -84,18 +85,25 @@ static int layout(int code, Layout *L)
         return 0;
     }
     hasm = L->fam == 3 || L->fam == 5 || L->fam == 6;
-    L->thr = L->fam == 5 ? -1 : i++;
-    L->ths = i++;
-    L->a[0] = i++; L->n[0] = i++; L->m[0] = hasm ? i++ : -1;
+    L->a[0] = 0; L->n[0] = 1;
+    L->thr = L->fam == 5 ? -1 : 2;
+    L->ths = 3; L->ks = 4; L->tau = 5;
+    L->h0 = L->ext ? 6 : -1;
+    i = 7;
     L->w2 = -1; L->a[1] = L->n[1] = L->m[1] = -1;
     if (L->modes == 2) {
-        L->w2 = i++; L->a[1] = i++; L->n[1] = i++; L->m[1] = hasm ? i++ : -1;
+        L->w2 = i++; L->a[1] = i++; L->n[1] = i++;
     }
-    L->h0 = L->ext ? i++ : -1;
+    L->m[0] = hasm ? i++ : -1;
+    if (L->modes == 2) L->m[1] = hasm ? i++ : -1;
     L->hr = L->fam == 5 ? i++ : -1;
-    L->ks = i++; L->tau = i++;
     L->om = L->ext ? i++ : -1;
     L->np = i;
+    {
+        int g[] = {L->thr, L->ths, L->a[0], L->n[0], L->m[0], L->w2, L->a[1], L->n[1], L->m[1], L->h0, L->hr, L->ks, L->tau, L->om}, k;
+        for (k = 0; k < 14; k++)
+            if (g[k] >= 0) L->grid[L->ng++] = g[k];
+    }
     return 1;
 }
 
@@ -567,8 +575,10 @@ void FortranCall(double *Height, int *Fitinfo, int *IN_FUNKTYP, double *IN_PARVE
     maxit = LMINTPAR[1] > 0 ? LMINTPAR[1] : 1000;
     rtol = LMFLOATPAR[0] > 0 ? LMFLOATPAR[0] : 1e-8;
     atol = LMFLOATPAR[1] > 0 ? LMFLOATPAR[1] : 1e-12;
-    for (i = 0; i < np; i++) {
-        double lo = LOWBON[i], hi = UPBON[i], v = IN_PARVECINI[i];
+    for (k = 0; k < L.ng; k++) {
+        double lo, hi, v;
+        i = L.grid[k];
+        lo = LOWBON[i]; hi = UPBON[i]; v = IN_PARVECINI[i];
         int fit = IFFIT[i] == 1 && isfinite(lo) && isfinite(hi) && hi > lo;
         if (!isfinite(v)) v = guess(&L, &D, i);
         if (IFFIT[i] == 1 && isfinite(lo) && isfinite(hi)) v = fmin(fmax(v, fmin(lo, hi)), fmax(lo, hi));

@@ -9,13 +9,18 @@
 ''' CD 00 capillary water only, 11 capillary plus non-capillary (adsorbed) water that reaches zero
 ''' at pF_dry, with a film conductivity part weighted by omega.
 ''' Conductivity is Mualem's with Ks and tau throughout. Parameter IDs are 1-based and give the
-''' position in IFFIT, IN_PARVECINI, LOWBON and UPBON: the retention parameters first (th_r, th_s,
-''' alpha|hm, n|sigma|lambda, [m], [w2, alpha2|hm2, n2|sigma2, [m2]], [pF_dry], [hr]), then Ks,
-''' tau, [omega]. The native fitting library uses the same order. pF_dry is held as a suction in
+''' position in IFFIT, IN_PARVECINI, LOWBON and UPBON, in the order of IdOrder: the chart ranges
+''' read th_s at 4, Ks at 5 and pF_dry at 7, so a model without th_r or pF_dry holds a
+''' DummyParameter there (not fitted, no grid row). The grids list the retention parameters (th_r,
+''' th_s, alpha|hm, n|sigma|lambda, [m], [w2, alpha2|hm2, n2|sigma2, [m2]], [pF_dry], [hr]), then
+''' Ks, tau, [omega]. The native fitting library uses the same IDs. pF_dry is held as a suction in
 ''' cm (10^pF), as the parameter grids expect. Description, Source and Attributes hold one text per
 ''' language: index 0 German, 1 English.
 ''' </remarks>
 Public Class ModelSelector
+
+    ''' <summary>Parameter names in ID order (ID = index + 1); the first seven positions are fixed.</summary>
+    Private Shared ReadOnly IdOrder() As String = {"alpha|hm", "n|sigma|lambda", "th_r", "th_s", "Ks", "tau", "pF_dry", "w2", "alpha2|hm2", "n2|sigma2", "m", "m2", "hr", "omega"}
 
     ''' <summary>Model codes in the order of the model grid.</summary>
     Public Shared ReadOnly Codes() As Integer = {4000, 5000, 6111, 6211, 2100, 2111, 2200, 2211, 1100, 1111, 1200, 1211, 3100, 3111, 3200, 3211}
@@ -57,7 +62,7 @@ Public Class ModelSelector
         Public Attributes() As String
         Public RetentionModelParameter() As Parameter
         Public ConductivityModelParameter() As Parameter
-        ''' <summary>Further parameters counted in IN_PARMAX; no model has any.</summary>
+        ''' <summary>Placeholders counted in IN_PARMAX at the fixed positions a model doesn't use.</summary>
         Public DummyParameter() As Parameter
     End Class
 
@@ -130,17 +135,20 @@ Public Class ModelSelector
         End If
 
         Dim id As Integer = 0
-        For Each par As Parameter In ret
-            id += 1
-            par.ID = id
-        Next
-        For Each par As Parameter In con
-            id += 1
-            par.ID = id
+        Dim dummies As New List(Of Parameter)
+        For Each names As String In IdOrder
+            Dim par As Parameter = ret.Concat(con).FirstOrDefault(Function(x) Array.IndexOf(names.Split("|"c), x.ParameterName) >= 0)
+            If par IsNot Nothing Then
+                id += 1
+                par.ID = id
+            ElseIf id < 7 Then
+                id += 1
+                dummies.Add(New Parameter With {.ID = id, .ParameterName = names, .Value = Double.NaN, .DefaultValue = Double.NaN})
+            End If
         Next
         m.RetentionModelParameter = ret.ToArray
         m.ConductivityModelParameter = con.ToArray
-        m.DummyParameter = Nothing
+        m.DummyParameter = If(dummies.Count = 0, Nothing, dummies.ToArray)
 
         Dim name As String
         Dim source As String

@@ -46,11 +46,24 @@ Public Class CalculationTests
 
         Assert.True(New Calculation().Fitting(fit))
 
-        Assert.Equal(0.05, fit.PARVEC(0), 2)
-        Assert.Equal(0.45, fit.PARVEC(1), 2)
-        Assert.Equal(0.02, fit.PARVEC(2), 3)
-        Assert.Equal(1.6, fit.PARVEC(3), 1)
+        Assert.Equal(0.02, fit.PARVEC(0), 3)
+        Assert.Equal(1.6, fit.PARVEC(1), 1)
+        Assert.Equal(0.05, fit.PARVEC(2), 2)
+        Assert.Equal(0.45, fit.PARVEC(3), 2)
         Assert.Equal(0.45, fit.HYDF(0, 1), 2)
+    End Sub
+
+    <Fact>
+    Public Sub EveryModelHoldsThsKsAndPFdryWhereTheChartRangesReadThem()
+        For Each code As Integer In ModelSelector.Codes
+            Dim fit As New FittingData
+            Dim model As ModelSelector.Model = fit.Reset_Fitting(code)
+            Dim ids = model.RetentionModelParameter.Concat(model.ConductivityModelParameter).Concat(If(model.DummyParameter, {})).ToDictionary(Function(p) p.ID, Function(p) p.ParameterName)
+            Assert.Equal(Enumerable.Range(1, fit.IN_PARMAX), ids.Keys.OrderBy(Function(i) i))
+            Assert.Equal("th_s", ids(4))
+            Assert.Equal("Ks", ids(5))
+            Assert.Equal("pF_dry", ids(7))
+        Next
     End Sub
 
     <Fact>
