@@ -546,7 +546,7 @@ Partial Public Class frmMain
         ' FullName is removed wherever it stands, then put in front, so it is never listed twice.
         ' Example: A,B,C with B added gives B,A,C.
         For i = 0 To 11
-            If FullName <> LastFile(i) Then
+            If Replace(FullName, "\", "/") <> Replace(LastFile(i), "\", "/") Then
                 LastFile_Temp(j) = LastFile(i)
                 j += 1
             End If
