@@ -82,7 +82,7 @@ Partial Public Class frmMain
         Next
 
         ' check if there is a directory separator at the end of the directory string
-        If VB.Right(folder, 1) <> "\" Then folder = folder & "\"
+        If VB.Right(folder, 1) <> "\" Then folder = folder.TrimEnd("/"c) & "\"
 
         ' if there is no directory create one
         Try
