@@ -133,6 +133,7 @@ Module Import
             End If
 
         Next
+        Data.Tension.PressureTransducerLocationCorrection = 1.91295
 
         'Gewichtswerte
         Dim dtScales = New DataView(ds.Tables("dtScalesValues"))

@@ -89,6 +89,7 @@ Public Class ImportTests
         Assert.Equal("Ring 2", Data(1).SampleName)
         Assert.Equal(358.0, Data(1).MK_Weight, 3)
         Assert.Equal(1.2, Data(1).Z1, 3)
+        Assert.Equal(Samples.TopTension(47) + 1.91295, Data(1).Tension.TensionTop(47), 2)
         Assert.Equal(47, Data(1).Weight.Length)
         Assert.Equal(Samples.GrossWeight(47) - 2, Data(1).Weight(47), 2)
         Assert.Equal(0.45, Data(1).InitialWatercontent, 6)
