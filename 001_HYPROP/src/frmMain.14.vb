@@ -155,6 +155,8 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim n As Integer = 0
 
+        dgvTension.CurrentCell = Nothing
+        dgvTension.CancelEdit()
         dgvTension.Rows.Clear()
         ' The loop runs from 0 to Length inclusive, so Length is used as the last index here.
         ' ManualMaxX below reads DateTime(Length) in the same way.
@@ -372,6 +374,8 @@ Partial Public Class frmMain
         Dim n As Integer = 0
 
 
+        Me.dgvWeight.CurrentCell = Nothing
+        Me.dgvWeight.CancelEdit()
         Me.dgvWeight.Rows.Clear()
         For i As Integer = 0 To hd.Weight.Length
             Me.dgvWeight.Rows.Add()
