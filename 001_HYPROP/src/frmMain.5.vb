@@ -223,7 +223,9 @@ Partial Public Class frmMain
         ' These two lines must stay in this order. With only the information page present (1
         ' page), inserting at 1 gives 2 pages, so index 2 is then in range; running the second
         ' line first would insert at 2 into a 1-page collection.
-        If Not Me.tabMain.TabPages.Contains(Me.tabMeasurements) Then Me.tabMain.TabPages.Insert(1, Me.tabMeasurements)
+        ' Mono's TabControl keeps the selected index, not the selected page, when pages are inserted or
+        ' removed, so the first page is selected before (here and in the overloads below).
+        If Not Me.tabMain.TabPages.Contains(Me.tabMeasurements) Then Me.tabMain.SelectedIndex = 0 : Me.tabMain.TabPages.Insert(1, Me.tabMeasurements)
         If Not Me.tabMain.TabPages.Contains(Me.tabEvaluation) Then Me.tabMain.TabPages.Insert(2, Me.tabEvaluation)
 
         Me.mnuDisplayKThetaFitting.Visible = True
@@ -244,7 +246,7 @@ Partial Public Class frmMain
 
         Me.tabMain.Visible = True
 
-        If Me.tabMain.TabPages.Contains(Me.tabMeasurements) Then Me.tabMain.TabPages.Remove(Me.tabMeasurements)
+        If Me.tabMain.TabPages.Contains(Me.tabMeasurements) Then Me.tabMain.SelectedIndex = 0 : Me.tabMain.TabPages.Remove(Me.tabMeasurements)
         If Me.tabMain.TabPages.Contains(Me.tabFitting) Then Me.tabMain.TabPages.Remove(Me.tabEvaluation)
 
         Me.mnuDisplayKThetaFitting.Visible = True
@@ -273,7 +275,7 @@ Partial Public Class frmMain
 
         Me.tabMain.Visible = True
 
-        If Me.tabMain.TabPages.Contains(Me.tabMeasurements) Then Me.tabMain.TabPages.Remove(Me.tabMeasurements)
+        If Me.tabMain.TabPages.Contains(Me.tabMeasurements) Then Me.tabMain.SelectedIndex = 0 : Me.tabMain.TabPages.Remove(Me.tabMeasurements)
         If Me.tabMain.TabPages.Contains(Me.tabFitting) Then Me.tabMain.TabPages.Remove(Me.tabEvaluation)
 
         Me.mnuDisplayRetentionFitting.Checked = True 'Tension curve
