@@ -411,9 +411,11 @@ Namespace Global.Gigasoft.ProEssentials
             Dim m = PeUserInterface.Menu
             For i = menu.Items.Count - 1 To 0 Step -1
                 Dim tag = CStr(menu.Items(i).Tag)
-                If tag = "set_default" OrElse tag = "page_setup" OrElse tag = "print" OrElse
+                ' ZedGraph's Save Image As starts with EMF, which Mono's GDI+ cannot write: the bitmap types only.
+                If tag = "save_as" AndAlso m.ExportDialog <> Enums.MenuControl.Hide Then menu.Items.Insert(i + 1, New ToolStripMenuItem(menu.Items(i).Text, Nothing, Sub(s, e) zg.SaveAsBitmap()))
+                If tag = "save_as" OrElse tag = "set_default" OrElse tag = "page_setup" OrElse tag = "print" OrElse
                    (m.UndoZoom = Enums.MenuControl.Hide AndAlso (tag = "unzoom" OrElse tag = "undo_all")) OrElse
-                   (m.ExportDialog = Enums.MenuControl.Hide AndAlso (tag = "copy" OrElse tag = "save_as")) Then menu.Items.RemoveAt(i)
+                   (m.ExportDialog = Enums.MenuControl.Hide AndAlso tag = "copy") Then menu.Items.RemoveAt(i)
             Next
             Dim top = 0
             For i = 0 To m.CustomMenuText.Count - 1
