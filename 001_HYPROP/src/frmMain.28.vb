@@ -717,8 +717,9 @@ Partial Public Class frmMain
             Dim info As New System.IO.DirectoryInfo(folder)
             If info.Exists Then
                 ' The folder is opened in Explorer only when it exists. Templates that resolve to
-                ' an empty folder skip this step.
-                System.Diagnostics.Process.Start("explorer", folder)
+                ' an empty folder skip this step. Mono reads a backslash in the arguments as an escape,
+                ' so the folder is given with the system's separator.
+                System.Diagnostics.Process.Start("explorer", folder.Replace("\"c, IO.Path.DirectorySeparatorChar))
                 System.Windows.Forms.Application.DoEvents()
             End If
         ElseIf cboPostProcessing.SelectedIndex = 2 AndAlso folder <> "" AndAlso postfix <> "" Then

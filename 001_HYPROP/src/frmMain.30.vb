@@ -196,8 +196,9 @@ Partial Public Class frmMain
             Case 3 'XML Öffnen
 
                 If txtFolderExport.Text <> "" AndAlso New IO.DirectoryInfo(txtFolderExport.Text).Exists Then
-                    ' The quotes keep paths with spaces together as one argument.
-                    Process.Start("explorer", """" & txtFolderExport.Text & """")
+                    ' The quotes keep paths with spaces together as one argument; Mono reads a backslash
+                    ' in them as an escape, so the folder is given with the system's separator.
+                    Process.Start("explorer", """" & txtFolderExport.Text.Replace("\"c, IO.Path.DirectorySeparatorChar) & """")
                 Else
                     MsgBox("Pfad '" & txtFolderExport.Text & "' nicht vorhanden!", MsgBoxStyle.Critical)
                 End If
