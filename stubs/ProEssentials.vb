@@ -259,8 +259,10 @@ Namespace Global.Gigasoft.ProEssentials
             If mode = Enums.ManualScaleControl.MinMax AndAlso min > max Then
                 Dim t = min : min = max : max = t
             End If
-            If mode = Enums.ManualScaleControl.Min OrElse mode = Enums.ManualScaleControl.MinMax Then sc.Min = min
-            If mode = Enums.ManualScaleControl.Max OrElse mode = Enums.ManualScaleControl.MinMax Then sc.Max = max
+            ' A limit that is no finite number (log10 of 0 for a chart without K points) is left to
+            ' the automatic scale, which draws the axes; GDI+ cannot draw at an infinite pixel.
+            If (mode = Enums.ManualScaleControl.Min OrElse mode = Enums.ManualScaleControl.MinMax) AndAlso Not (Double.IsNaN(min) OrElse Double.IsInfinity(min)) Then sc.Min = min
+            If (mode = Enums.ManualScaleControl.Max OrElse mode = Enums.ManualScaleControl.MinMax) AndAlso Not (Double.IsNaN(max) OrElse Double.IsInfinity(max)) Then sc.Max = max
         End Sub
 
         Private Function SubsetColor(s As Integer) As Color
