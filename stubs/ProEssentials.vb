@@ -259,8 +259,10 @@ Namespace Global.Gigasoft.ProEssentials
             If mode = Enums.ManualScaleControl.MinMax AndAlso min > max Then
                 Dim t = min : min = max : max = t
             End If
-            If mode = Enums.ManualScaleControl.Min OrElse mode = Enums.ManualScaleControl.MinMax Then sc.Min = min
-            If mode = Enums.ManualScaleControl.Max OrElse mode = Enums.ManualScaleControl.MinMax Then sc.Max = max
+            ' A limit that is no finite number (log10 of 0 for a chart without K points) is left to
+            ' the automatic scale, which draws the axes; GDI+ cannot draw at an infinite pixel.
+            If (mode = Enums.ManualScaleControl.Min OrElse mode = Enums.ManualScaleControl.MinMax) AndAlso Not (Double.IsNaN(min) OrElse Double.IsInfinity(min)) Then sc.Min = min
+            If (mode = Enums.ManualScaleControl.Max OrElse mode = Enums.ManualScaleControl.MinMax) AndAlso Not (Double.IsNaN(max) OrElse Double.IsInfinity(max)) Then sc.Max = max
         End Sub
 
         Private Function SubsetColor(s As Integer) As Color
@@ -411,9 +413,11 @@ Namespace Global.Gigasoft.ProEssentials
             Dim m = PeUserInterface.Menu
             For i = menu.Items.Count - 1 To 0 Step -1
                 Dim tag = CStr(menu.Items(i).Tag)
-                If tag = "set_default" OrElse tag = "page_setup" OrElse tag = "print" OrElse
+                ' ZedGraph's Save Image As starts with EMF, which Mono's GDI+ cannot write: the bitmap types only.
+                If tag = "save_as" AndAlso m.ExportDialog <> Enums.MenuControl.Hide Then menu.Items.Insert(i + 1, New ToolStripMenuItem(menu.Items(i).Text, Nothing, Sub(s, e) zg.SaveAsBitmap()))
+                If tag = "save_as" OrElse tag = "set_default" OrElse tag = "page_setup" OrElse tag = "print" OrElse
                    (m.UndoZoom = Enums.MenuControl.Hide AndAlso (tag = "unzoom" OrElse tag = "undo_all")) OrElse
-                   (m.ExportDialog = Enums.MenuControl.Hide AndAlso (tag = "copy" OrElse tag = "save_as")) Then menu.Items.RemoveAt(i)
+                   (m.ExportDialog = Enums.MenuControl.Hide AndAlso tag = "copy") Then menu.Items.RemoveAt(i)
             Next
             Dim top = 0
             For i = 0 To m.CustomMenuText.Count - 1
