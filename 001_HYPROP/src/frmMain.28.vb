@@ -101,19 +101,7 @@ Partial Public Class frmMain
         End Try
 
         'Set the list separator used in the export
-        Dim sepa As Char
-        ' An empty setting uses the first character of the culture's list separator. A value other
-        ' than the four listed leaves sepa at its default Char.
-        Select Case My.Settings.ListSeparator
-            Case ""
-                sepa = CChar(CultureInfo.CurrentCulture.TextInfo.ListSeparator)
-            Case "Tabulator"
-                sepa = Chr(9)
-            Case "Semicolon"
-                sepa = ";"
-            Case "Blank"
-                sepa = CChar(" ")
-        End Select
+        Dim sepa As Char = ListSeparator()
 
         ' if other culture settings are used, define and use a clone of the current culture info
         Dim newCultureInfo As CultureInfo = CType(System.Threading.Thread.CurrentThread.CurrentCulture.Clone(), CultureInfo)
@@ -737,6 +725,26 @@ Partial Public Class frmMain
         Application.DoEvents()
 
     End Sub
+
+    ''' <summary>
+    ''' The list separator of the csv exports, which the CSV import reads too.
+    ''' </summary>
+    Private Function ListSeparator() As Char
+        Dim sepa As Char
+        ' An empty setting uses the first character of the culture's list separator. A value other
+        ' than the four listed leaves sepa at its default Char.
+        Select Case My.Settings.ListSeparator
+            Case ""
+                sepa = CChar(CultureInfo.CurrentCulture.TextInfo.ListSeparator)
+            Case "Tabulator"
+                sepa = Chr(9)
+            Case "Semicolon"
+                sepa = ";"
+            Case "Blank"
+                sepa = CChar(" ")
+        End Select
+        Return sepa
+    End Function
 
 #End Region
 

@@ -90,13 +90,7 @@ Partial Public Class frmMain
         If Files Is Nothing Then Exit Sub
 
         ' The list separator is the one the csv(simple) export writes.
-        Dim Separator As Char = CChar(Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator)
-        Select Case My.Settings.ListSeparator
-            Case "Tabulator" : Separator = Chr(9)
-            Case "Semicolon" : Separator = ";"
-            Case "Blank" : Separator = " "
-        End Select
-        ShowImportedSample(Import.OpenCSVSimple(Files(0), Separator))
+        ShowImportedSample(Import.OpenCSVSimple(Files(0), ListSeparator()))
     End Sub
 
     Private Sub mnuImportFromExcel_Click(sender As Object, e As EventArgs) Handles mnuImportFromExcel.Click
