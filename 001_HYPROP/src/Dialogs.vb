@@ -35,4 +35,17 @@ Public Module Dialogs
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Opens a web address or a file with the system's program for it. On Unix that is xdg-open,
+    ''' since Mono's Process.Start opens neither; a backslash in a path is given as the system's
+    ''' separator there.
+    ''' </summary>
+    Public Sub OpenWithSystem(ByVal Target As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & Target.Replace("\"c, IO.Path.DirectorySeparatorChar) & """")
+        Else
+            Process.Start(Target)
+        End If
+    End Sub
+
 End Module

@@ -102,7 +102,7 @@ Public Class frmCheckforUpdates
         ' nothing.
         If Uri.TryCreate(HTMLLink, UriKind.Absolute, DownloadUri) AndAlso _
            (DownloadUri.Scheme = Uri.UriSchemeHttp OrElse DownloadUri.Scheme = Uri.UriSchemeHttps) Then
-            Process.Start(DownloadUri.AbsoluteUri)
+            OpenWithSystem(DownloadUri.AbsoluteUri)
         End If
 
         Cursor.Current = Cursors.Default

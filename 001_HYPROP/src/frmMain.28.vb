@@ -716,7 +716,7 @@ Partial Public Class frmMain
             ' only if it exists.
             Dim info As New System.IO.FileInfo(folder & postfix & ext)
             If info.Exists Then
-                System.Diagnostics.Process.Start(folder & postfix & ext)
+                OpenWithSystem(folder & postfix & ext)
             End If
         End If
         ' Finally for all exports

@@ -183,7 +183,7 @@ Partial Public Class frmMain
         Application.DoEvents()
 
         ' Show download webpage
-        Process.Start(uriUpdate.AbsoluteUri)
+        OpenWithSystem(uriUpdate.AbsoluteUri)
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
 

@@ -552,7 +552,7 @@ Partial Public Class frmMain
 
         Try
             If System.IO.File.Exists(strPDFPath & System.IO.Path.DirectorySeparatorChar & strPDFName) Then
-                System.Diagnostics.Process.Start(strPDFPath & System.IO.Path.DirectorySeparatorChar & strPDFName)
+                OpenWithSystem(strPDFPath & System.IO.Path.DirectorySeparatorChar & strPDFName)
             Else
                 MsgBox("The user manual is not available!", MsgBoxStyle.Exclamation)
             End If

@@ -24,8 +24,8 @@ Partial Public Class frmMain
       ' A missing file and a failure to open it give different messages, so the user can tell them
       ' apart.
       If File.Exists(strPath & Path.DirectorySeparatorChar & strFile) Then
-        ' Process.Start opens the PDF with whatever program the system associates with it.
-        Process.Start(strPath & Path.DirectorySeparatorChar & strFile)
+        ' OpenWithSystem opens the PDF with whatever program the system associates with it.
+        OpenWithSystem(strPath & Path.DirectorySeparatorChar & strFile)
       Else
         MsgBox("The user manual is not available!", MsgBoxStyle.Exclamation)
       End If

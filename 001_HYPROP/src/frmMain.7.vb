@@ -535,11 +535,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuHomepage_Click(sender As System.Object, e As System.EventArgs) Handles mnuAutoUpdate.Click
-        Process.Start(HomURL)
+        OpenWithSystem(HomURL)
     End Sub
 
     Private Sub picBackground_DoubleClick(sender As System.Object, e As System.EventArgs) Handles picBackground.DoubleClick
-        Process.Start(HomURL)
+        OpenWithSystem(HomURL)
     End Sub
 
 
