@@ -236,8 +236,9 @@ Namespace Global.Gigasoft.ProEssentials
                 Next
             End If
 
-            ' The first bottom title "left|center|right" is written under the chart.
-            Dim bottom = PeString.MultiBottomTitles(0)
+            ' The first bottom title "left|center|right" is written under the printed or exported
+            ' chart only: the callers set it for the output and clear it after.
+            Dim bottom = If(onScreen, "", PeString.MultiBottomTitles(0))
             g.Margin.Bottom = If(String.IsNullOrEmpty(bottom), 10, 10 + 12 * f)
             If Not String.IsNullOrEmpty(bottom) Then
                 Dim parts = bottom.Split("|"c)

@@ -185,6 +185,8 @@ Partial Public Class frmMain
         Dim n As Integer = 0
 
         Charts.FormatTensionChart(FormatTensionGraph, hd)
+        FormatTensionGraph.PeString.YAxisLabel = "Tension [" & tuTensionUnit.ToString() & "]"
+        Dim unitFactor As Single = HypropData.GetTensionUnitFactor(tuTensionUnit)
 
         Dim mw As Single = 0
         Dim padding As Single = 0
@@ -215,40 +217,40 @@ Partial Public Class frmMain
                 If hd.StartMeasurement.ToOADate <= hd.Tension.DateTime(i).ToOADate And hd.StopCalculationBottom.ToOADate > hd.Tension.DateTime(i).ToOADate Then
                     FormatTensionGraph.PeData.Y(4, n) = -99999
                     FormatTensionGraph.PeData.Xii(4, n) = -99999
-                    ' Every tension value drawn is multiplied by tuTensionUnit, so the chart
-                    ' follows the selected unit while the table shows the raw values.
-                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * tuTensionUnit
+                    ' Every tension value drawn is multiplied by the factor of tuTensionUnit, so the
+                    ' chart follows the selected unit while the table shows the raw values.
+                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(2, n) = hd.Tension.DateTime(i).ToOADate
                 Else
-                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(4, n) = hd.Tension.DateTime(i).ToOADate
-                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(2, n) = hd.Tension.DateTime(i).ToOADate
 
                 End If
                 If hd.StartMeasurement.ToOADate <= hd.Tension.DateTime(i).ToOADate And hd.StopCalculationTop.ToOADate > hd.Tension.DateTime(i).ToOADate Then
                     FormatTensionGraph.PeData.Y(5, n) = -99999
                     FormatTensionGraph.PeData.Xii(5, n) = -99999
-                    FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(3, n) = hd.Tension.DateTime(i).ToOADate
                 Else
-                    FormatTensionGraph.PeData.Y(5, n) = hd.Tension.TensionTop(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(5, n) = hd.Tension.TensionTop(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(5, n) = hd.Tension.DateTime(i).ToOADate
-                    FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(3, n) = hd.Tension.DateTime(i).ToOADate
                 End If
             Else
                 ' Readings from StartMeasurement up to, but not including, StopCalculation go to
                 ' series 2 and 3. All other readings go to series 4 and 5.
                 If hd.StartMeasurement.ToOADate <= hd.Tension.DateTime(i).ToOADate And hd.StopCalculation.ToOADate > hd.Tension.DateTime(i).ToOADate Then ' Alle unterhalb der Line
-                    FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(3, n) = hd.Tension.TensionTop(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(3, n) = hd.Tension.DateTime(i).ToOADate
-                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(2, n) = hd.Tension(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(2, n) = hd.Tension.DateTime(i).ToOADate
                 Else
-                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(4, n) = hd.Tension(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(4, n) = hd.Tension.DateTime(i).ToOADate
-                    FormatTensionGraph.PeData.Y(5, n) = hd.Tension.TensionTop(i) * tuTensionUnit
+                    FormatTensionGraph.PeData.Y(5, n) = hd.Tension.TensionTop(i) * unitFactor
                     FormatTensionGraph.PeData.Xii(5, n) = hd.Tension.DateTime(i).ToOADate
                 End If
             End If
