@@ -287,7 +287,7 @@ Public Class Calculation
             Slope = (Data.Tension.TensionTop(Index_2) - Data.Tension.TensionTop(Index_1)) / (Data.Tension.DateTime(Index_2).ToOADate - Data.Tension.DateTime(Index_1).ToOADate)
             Intercept = Data.Tension.TensionTop(Index_1) - Slope * (Data.Tension.DateTime(Index_1).ToOADate)
             VergleichWert = Nothing
-            For i As Integer = Index_2 To Index
+            For i As Integer = Index_2 To Index - 1
                 TensionLine = Intercept + Slope * Data.Tension.DateTime(i).ToOADate
                 If (Data.Tension.TensionTop(i) + DELTA < TensionLine And Data.Tension.TensionTop(i + 1) < Data.Tension.TensionTop(i)) Then
                     StopPoint = i
@@ -661,6 +661,7 @@ Public Class Calculation
         If EVATH Is Nothing Or EVAK Is Nothing Or EVATH.GetLength(0) = 0 Or EVAK.GetLength(0) = 0 Then
             Return False
         End If
+        Return True
 
     End Function
 #End Region
@@ -872,6 +873,7 @@ Public Class Calculation
                 frm.lbMessage.Text = "You can't select more then 12 Parameter. Please modify your fitting Parameter."
                 frm.TopMost = True
                 frm.ShowDialog()
+                frm.Dispose()
 
                 Return False
             End If
