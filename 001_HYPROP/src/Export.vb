@@ -42,9 +42,10 @@ Public Class Export
                 ' A row that cannot be added ends the import, such as one whose first field
                 ' does not convert to DateTime or that has more values than columns. Earlier
                 ' rows stay in the table.
-                Exit For
+                Return False
             End Try
         Next
+        Return True
     End Function
 
     Public Shared Sub WriteDataSetToCSV(DirectoryName As String, ByVal dataset As DataSet, ByVal Month As Boolean, seperator As Char)
@@ -60,7 +61,7 @@ Public Class Export
         Dim SqlTable As DataTable
 
         For Each SqlTable In dataset.Tables
-            WriteDataTableToCSV(Path & dataset.DataSetName & "_", SqlTable, seperator, False)
+            WriteDataTableToCSV(Path & dataset.DataSetName & "_" & SqlTable.TableName, SqlTable, seperator, False)
         Next
     End Sub
 
@@ -178,17 +179,18 @@ Public Class Export
                     Case "XLSX"
                         DirectoryPath = Replace(Path, "csv", "xlsx")
                         If Not (System.IO.Directory.Exists(DirectoryPath)) Then System.IO.Directory.CreateDirectory(DirectoryPath)
-                        xp.Export(dataset, DirectoryPath + Replace(Replace(SchedualsName.Item(0), "_*", ""), "csv", "xlsx"), 2048, True, True)
+                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "xlsx"), 2048, True, True)
                     Case "HTML"
                         DirectoryPath = Replace(Path, "csv", "HTML")
                         If Not (System.IO.Directory.Exists(DirectoryPath)) Then System.IO.Directory.CreateDirectory(DirectoryPath)
-                        xp.Export(dataset, DirectoryPath + Replace(Replace(SchedualsName.Item(0), "_*", ""), "csv", "html"), 32, True, True)
+                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "html"), 32, True, True)
                 End Select
             Next
 
 
         Next
 
+        Return True
     End Function
 
 
