@@ -33,8 +33,8 @@ Friend Class FileExplorer
             .mask = &H8
             .stateMask = &HF000
             ' The state-image bits are 0xF000, so a state of 0 removes the state image, which
-            ' hides the checkbox.
-            .state = 0
+            ' hides the checkbox, and 0x1000 selects state image 1, the unchecked box.
+            .state = If(Checked, &H1000, 0)
 
         End With
         Dim ptv As IntPtr = Marshal.AllocHGlobal(Marshal.SizeOf(tv))
@@ -130,6 +130,7 @@ Friend Class FileExplorer
             End If
             i += 1
         Loop Until i > parts.Length - 1
+        Return i > parts.Length - 1
 
     End Function
 
@@ -177,10 +178,10 @@ Friend Class FileExplorer
         Dim pathDirInfo As DirectoryInfo
         Dim pathFileInfo As FileInfo
         Dim ChildNode As TreeNode
-        If parentNode.Nodes.Count > 0 Then
+        If parentNode.Nodes.Count > 0 AndAlso parentNode.Nodes(0).Text = "" Then
 
-            ' The first child is taken to be the blank placeholder. A node with no children is not
-            ' filled.
+            ' The node is filled only while its first child is the blank placeholder. A node with no
+            ' children is not filled.
             parentNode.Nodes(0).Remove()
             For Each pathDirInfo In theFolder.GetDirectories()
                 ChildNode = New TreeNode()
