@@ -116,9 +116,9 @@ Partial Public Class frmMain
                 Dim dblResUGES(,) As Double
                 If Not hd.EVATH_WP4 Is Nothing Then
 
-                    ReDim dblResUGES(hd.EVATH_WP4.GetUpperBound(0) + dblRes.GetUpperBound(0), 6)
+                    ReDim dblResUGES(hd.EVATH_WP4.GetLength(0) + dblRes.GetLength(0) - 1, 6)
 
-                    For i As Integer = 0 To hd.EVATH_WP4.GetUpperBound(0) - 1
+                    For i As Integer = 0 To hd.EVATH_WP4.GetUpperBound(0)
                         dblResUGES(i, 0) = hd.EVATH_WP4(i, 0)
                         dblResUGES(i, 1) = hd.EVATH_WP4(i, 1)
                         dblResUGES(i, 2) = hd.EVATH_WP4(i, 2)
@@ -128,14 +128,14 @@ Partial Public Class frmMain
                         dblResUGES(i, 6) = hd.EVATH_WP4(i, 6)
                     Next
 
-                    For i As Integer = hd.EVATH_WP4.GetUpperBound(0) To dblResUGES.GetUpperBound(0)
-                        dblResUGES(i, 0) = dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 0)
-                        dblResUGES(i, 1) = dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 1)
-                        dblResUGES(i, 2) = dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 2)
-                        dblResUGES(i, 3) = dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 3)
+                    For i As Integer = hd.EVATH_WP4.GetLength(0) To dblResUGES.GetUpperBound(0)
+                        dblResUGES(i, 0) = dblRes(i - hd.EVATH_WP4.GetLength(0), 0)
+                        dblResUGES(i, 1) = dblRes(i - hd.EVATH_WP4.GetLength(0), 1)
+                        dblResUGES(i, 2) = dblRes(i - hd.EVATH_WP4.GetLength(0), 2)
+                        dblResUGES(i, 3) = dblRes(i - hd.EVATH_WP4.GetLength(0), 3)
 
                         Dim Luftspannung As Single
-                        Luftspannung = ((dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 1) - dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 2)) / (dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 2) - dblRes(i - hd.EVATH_WP4.GetUpperBound(0), 3))) * 100
+                        Luftspannung = ((dblRes(i - hd.EVATH_WP4.GetLength(0), 1) - dblRes(i - hd.EVATH_WP4.GetLength(0), 2)) / (dblRes(i - hd.EVATH_WP4.GetLength(0), 2) - dblRes(i - hd.EVATH_WP4.GetLength(0), 3))) * 100
 
                         dblResUGES(i, 5) = Math.Round(Luftspannung, 2)
                         dblResUGES(i, 6) = Math.Round(Luftspannung * Format(Density(hd.SoilDryWeight, hd.A * hd.Zcol + hd.VolumeCorrection - 1), "#0.00"), 2)
@@ -220,6 +220,8 @@ Partial Public Class frmMain
         clipboardData = Clipboard.GetDataObject()
 
         Dim stringData As String = DirectCast(clipboardData.GetData(DataFormats.Text), String)
+
+        If stringData Is Nothing Then Return 0
 
         Dim lines() As String = stringData.Split(delimiters, StringSplitOptions.RemoveEmptyEntries)
 
@@ -438,9 +440,13 @@ Public Class ExportTemplate
 
     Public Shared Function Load(File As String) As ExportTemplate
         Dim fs As New FileStream(File, FileMode.Open)
-        Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        Dim hr As ExportTemplate = DirectCast(f.Deserialize(fs), ExportTemplate)
-        fs.Close()
+        Dim hr As ExportTemplate
+        Try
+            Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            hr = DirectCast(f.Deserialize(fs), ExportTemplate)
+        Finally
+            fs.Close()
+        End Try
 
         Return hr
     End Function
@@ -458,9 +464,15 @@ Public Class ExportTemplate
         If fInfo.Exists AndAlso MsgBox(Replace(My.Resources.NAMEAlreadyExits_ShouldTheTemplateBeReplaced, "<NAME>", Name), MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Return False
 
         Dim fs As New FileStream(File, FileMode.Create)
-        Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        f.Serialize(fs, Me)
-        fs.Close()
+        Try
+            Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            f.Serialize(fs, Me)
+            fs.Close()
+        Catch
+            fs.Close()
+            System.IO.File.Delete(File)
+            Throw
+        End Try
 
         Return True
     End Function
