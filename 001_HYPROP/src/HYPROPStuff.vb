@@ -213,10 +213,11 @@ Public Class HypropData
     Public Shared Function LoadBinary(ByVal File As String) As HypropData
         Try
             'loading data
-            Dim stream As New FileStream(File, FileMode.Open)
-            Dim formatter As New Binary.BinaryFormatter
-            Dim data As HypropData = formatter.Deserialize(stream)
-            stream.Close()
+            Dim data As HypropData
+            Using stream As New FileStream(File, FileMode.Open)
+                Dim formatter As New Binary.BinaryFormatter
+                data = formatter.Deserialize(stream)
+            End Using
             data.FileName = File
 
             If data.Version <= 1.3F OrElse data.A = 0.0 Then
@@ -309,12 +310,12 @@ Public Class HypropData
         Try
             If data.Readonly And Override OrElse Not data.Readonly Then
                 'Speichern der Datei
-                Dim stream As New FileStream(File, FileMode.Create)
-                Dim formatter As New Binary.BinaryFormatter
-                data.Version = New HypropData().Version
-                data.IsSaved = True
-                formatter.Serialize(stream, data)
-                stream.Close()
+                Using stream As New FileStream(File, FileMode.Create)
+                    Dim formatter As New Binary.BinaryFormatter
+                    data.Version = New HypropData().Version
+                    data.IsSaved = True
+                    formatter.Serialize(stream, data)
+                End Using
                 data.FileName = File
             ElseIf data.Readonly AndAlso Not Override Then
                 MsgBox("The file is in read only mode. Edits can be done but not saved." & vbNewLine & vbNewLine &
@@ -435,10 +436,11 @@ Public Class FittingData
     Public Shared Function LoadBinary(ByVal File As String) As FittingData
         Try
             'loading data
-            Dim stream As New FileStream(File, FileMode.Open)
-            Dim formatter As New Binary.BinaryFormatter
-            Dim data As FittingData = formatter.Deserialize(stream)
-            stream.Close()
+            Dim data As FittingData
+            Using stream As New FileStream(File, FileMode.Open)
+                Dim formatter As New Binary.BinaryFormatter
+                data = formatter.Deserialize(stream)
+            End Using
             data.FileName = File
 
             If data.PFBOUNS Is Nothing Then
@@ -477,11 +479,11 @@ Public Class FittingData
     Public Function SaveBinary(ByVal File As String, ByRef data As FittingData) As Boolean
         Try
             'speichern der Datei
-            Dim stream As New FileStream(File, FileMode.Create)
-            Dim formatter As New Binary.BinaryFormatter
-            data.IsSaved = True
-            formatter.Serialize(stream, data)
-            stream.Close()
+            Using stream As New FileStream(File, FileMode.Create)
+                Dim formatter As New Binary.BinaryFormatter
+                data.IsSaved = True
+                formatter.Serialize(stream, data)
+            End Using
             data.FileName = File
             Return True
         Catch ex As Exception
