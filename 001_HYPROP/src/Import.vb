@@ -198,9 +198,9 @@ Module Import
 
             ' FileShare.ReadWrite lets the workbook be read while another program still has it
             ' open. The stream is closed once the workbook has been loaded.
-            Dim objReader As New System.IO.FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            ThisBook = New XLWorkbook(objReader)
-            objReader.Close()
+            Using objReader As New System.IO.FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                ThisBook = New XLWorkbook(objReader)
+            End Using
 
             ThisWorksheet = Nothing
             If ThisBook.Worksheets.Count > 0 Then
@@ -235,8 +235,8 @@ Module Import
 
         ' Either the retention or the conductivity file may be passed; both are then looked up
         ' from the shared base name.
-        Filename = Replace(Filename, "_retc.csv", "")
-        Filename = Replace(Filename, "_cond.csv", "")
+        Filename = Replace(Filename, "_retc.csv", "", 1, -1, CompareMethod.Text)
+        Filename = Replace(Filename, "_cond.csv", "", 1, -1, CompareMethod.Text)
 
         If IO.File.Exists(Filename & "_retc.csv") Then
             data = ImportCSV(Filename & "_retc.csv")
@@ -429,9 +429,10 @@ Module Import
 
     Public Function OpenExcelFit(ByVal Filename As String) As FittingData
 
-        Dim objReader As New System.IO.FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-        Dim Book As New XLWorkbook(objReader)
-        objReader.Close()
+        Dim Book As XLWorkbook
+        Using objReader As New System.IO.FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            Book = New XLWorkbook(objReader)
+        End Using
         Dim Sheet As ClosedXML.Excel.IXLWorksheet = Nothing
         Dim Data(,) As Double
         Dim FitData As New FittingData
@@ -481,7 +482,7 @@ Module Import
 
         ' Example: "Loam.xlsx" becomes "Loam.fit". Filename is ByVal, so the caller's path is
         ' unchanged.
-        Filename = Replace(Filename, "xlsx", "fit")
+        Filename = IO.Path.ChangeExtension(Filename, ".fit")
         FitData.SampleName = Left(IO.Path.GetFileName(Filename), IO.Path.GetFileName(Filename).Length - 4)
         FitData.FileName = Filename
         Return FitData
@@ -489,9 +490,10 @@ Module Import
     End Function
     Public Function OpenExcelSimple(ByVal Filename As String) As HypropData
 
-        Dim objReader As New System.IO.FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-        Dim Book As New XLWorkbook(objReader)
-        objReader.Close()
+        Dim Book As XLWorkbook
+        Using objReader As New System.IO.FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            Book = New XLWorkbook(objReader)
+        End Using
         Dim Sheet As ClosedXML.Excel.IXLWorksheet = Nothing
         Dim Data As New HypropData
 
@@ -703,7 +705,7 @@ Module Import
         ' Split layout, only tried when no combined sheet with data was found. Weights are read
         ' only if "Measurements-Weight" exists; otherwise the weight series stays empty.
         If Not MeasurementsFound And Book.TryGetWorksheet("Measurements-Tension", Sheet) Then
-            If Not Sheet.Cell(1, 2).Value.Equals(DBNull.Value) Then
+            If Not Sheet.Cell(2, 1).Value.Equals(DBNull.Value) And Not Sheet.Cell(2, 1).Value.Equals("") Then
                 MeasurementsFound = True
 
                 dtTension = New ArrayList
@@ -792,7 +794,7 @@ Module Import
 
 
         ' Example: "Loam.xlsx" becomes "Loam.bhdx".
-        Filename = Replace(Filename, ".xlsx", ".bhdx")
+        Filename = IO.Path.ChangeExtension(Filename, ".bhdx")
         Data.FileName = Filename
 
         ' A DateTime that was never set equals Nothing. When no air entry point is used, the end
@@ -822,7 +824,7 @@ Module Import
 
         ' The config, tension and weight files share this base name. The caller's variable ends as
         ' the base plus ".bhd".
-        Filename = Replace(Filename, "_Config.csv", "")
+        Filename = Replace(Filename, "_Config.csv", "", 1, -1, CompareMethod.Text)
         Dim Data As New HypropData(OriginValue.CSV)
 
         ' The config file must be read first, because ParseCSVTension turns Z1 and Z2 into the
@@ -1015,7 +1017,7 @@ Module Import
 
         For Each regMatch As Match In m
             CU = regMatch.Result("${field}").Replace("""""", """")
-            CU = regMatch.Result("${field}").Replace(vbTab, """")
+            CU = CU.Replace(vbTab, " ")
             FoundRowBreak = regMatch.Result("${rowbreak}")
             If CU.Length > 0 Then
                 Select Case i
