@@ -92,6 +92,7 @@
         Dim dt As Date
         dat = 4
         m = Tension(0)
+        dt = DateTime(0)
         For i = 0 To _Length - 1
             If Tension(i) > m Then
                 m = Tension(i)
