@@ -317,7 +317,7 @@ Partial Public Class dsFieldCampain
             Me.columnSubAdress.AllowDBNull = false
             Me.columnpf.Caption = "PMEAN"
             Me.columntheta.Caption = "WCMEAN"
-            Me.columnK.Caption = "WCMEAN"
+            Me.columnK.Caption = "K"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
