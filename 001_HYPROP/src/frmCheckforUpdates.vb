@@ -11,6 +11,10 @@ Public Class frmCheckforUpdates
     Private WithEvents AutoUpdate As New ELDANORAutoUpdate
     Private HTMLLink As String
 
+    <System.Runtime.InteropServices.DllImport("user32.dll")> _
+    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+    End Function
+
 #End Region
 
 #Region " Load "
@@ -21,7 +25,14 @@ Public Class frmCheckforUpdates
         ' Visible.
         Me.Visible = False
 
-        Me.Icon = System.Drawing.Icon.FromHandle(New Bitmap(My.Resources.HYPROP).GetHicon)
+        Using IconBitmap As New Bitmap(My.Resources.HYPROP)
+            Dim IconHandle As IntPtr = IconBitmap.GetHicon
+            Using TempIcon As System.Drawing.Icon = System.Drawing.Icon.FromHandle(IconHandle)
+                Me.Icon = CType(TempIcon.Clone, System.Drawing.Icon)
+            End Using
+            ' Only Windows has user32's DestroyIcon; elsewhere the icon object owns the handle.
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(IconHandle)
+        End Using
 
         ' Both handlers are attached before IsCurrentVersion runs, so a result raised by that call
         ' is not missed.
