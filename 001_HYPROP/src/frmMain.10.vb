@@ -21,7 +21,8 @@ Partial Public Class frmMain
             ' The resource name must match the full name of the embedded template. Placeholders
             ' like "<SampleName>" are looked up in this template, so each string below must match
             ' its text exactly.
-            Dim workbook As XLWorkbook = New XLWorkbook(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("HYPROP.TemplatHYPROP_wildcard.xlsx"))
+            Using templateStream As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("HYPROP.TemplatHYPROP_wildcard.xlsx")
+            Using workbook As XLWorkbook = New XLWorkbook(templateStream)
             Dim n As Integer
 
             'Fill protocol sample informations
@@ -30,7 +31,7 @@ Partial Public Class frmMain
             FindCellWithWildcard(workbook, "<StopOfMeasurement>", hd_hdi.StopMeasurement.ToString)
             FindCellWithWildcard(workbook, "<DurationOfMeasurement>", hd_hdi.DurationMeasurement)
 
-            FindCellWithWildcard(workbook, "<SoilSurfaceArea>", hd_hdi.V)
+            FindCellWithWildcard(workbook, "<SoilSurfaceArea>", hd_hdi.A)
             FindCellWithWildcard(workbook, "<SoilColumnHeight>", hd_hdi.Zcol)
 
             FindCellWithWildcard(workbook, "<PositionLowerTensiometer>", hd_hdi.Z1)
@@ -225,6 +226,8 @@ Partial Public Class frmMain
             ' The file is written only after every placeholder is filled, so an exception anywhere
             ' above leaves no output file.
             workbook.SaveAs(Filename)
+            End Using
+            End Using
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
