@@ -16,7 +16,7 @@ Partial Public Class frmMain
         Try
             ' If this resource name is not found, no stream is returned and the workbook cannot be
             ' opened. The error goes to the Catch block.
-            Dim TempMappe As XLWorkbook = New XLWorkbook(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("HYPROP.TemplatHYPROPMulti.xlsx"))
+            Using TempStream As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("HYPROP.TemplatHYPROPMulti.xlsx"), TempMappe As XLWorkbook = New XLWorkbook(TempStream)
             Dim TempSheet As IXLWorksheet = Nothing
             Dim TempDataTable As System.Data.DataTable
 
@@ -107,6 +107,7 @@ Partial Public Class frmMain
             ' file is written.
             TempMappe.SaveAs(Filename)
             Return True
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
