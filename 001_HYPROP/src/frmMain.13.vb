@@ -41,7 +41,7 @@ Partial Public Class frmMain
                 .Add(lblStartMeasurement.Text, Data.StartMeasurement)
                 xporter.Styles.Add(GeneratedExportStyle(dt.TableName, dt.Rows.Count - 1, 1, Data.StartMeasurement))
                 .Add(lblStopMeasurement.Text, Data.StopMeasurement)
-                xporter.Styles.Add(GeneratedExportStyle(dt.TableName, dt.Rows.Count - 1, 1, Data.StartMeasurement))
+                xporter.Styles.Add(GeneratedExportStyle(dt.TableName, dt.Rows.Count - 1, 1, Data.StopMeasurement))
                 .Add(lblDurationMeasurement.Text, Data.DurationMeasurement)
                 ' Geometric Parameters
                 .Add(gbGeometricParameter.Text)
