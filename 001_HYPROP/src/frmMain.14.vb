@@ -405,7 +405,7 @@ Partial Public Class frmMain
 
         ' Points from Weight.Length + 1 up to and including Points are set to -99999, so weight
         ' points left over from longer data are not drawn.
-        For i As Integer = hd.Weight.Length + 1 To FormatScalesGraph.PeData.Points
+        For i As Integer = hd.Weight.Length + 1 To FormatScalesGraph.PeData.Points - 1
             FormatScalesGraph.PeData.Xii(0, i) = -99999
             FormatScalesGraph.PeData.Y(0, i) = -99999
         Next
@@ -420,7 +420,7 @@ Partial Public Class frmMain
 
             Next
 
-            For i As Integer = hd.OUTINTERPOL.Length / 4 To FormatTensionGraph.PeData.Points - 1
+            For i As Integer = hd.OUTINTERPOL.Length / 4 To FormatScalesGraph.PeData.Points - 1
                 FormatScalesGraph.PeData.Xii(1, i) = -99999
                 FormatScalesGraph.PeData.Y(1, i) = -99999
             Next
