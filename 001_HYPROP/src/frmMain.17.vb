@@ -323,6 +323,7 @@ Partial Public Class frmMain
         tb.Name = sender.name
         ' Shortcuts are disabled so that pasting cannot bypass the key filter.
         tb.ShortcutsEnabled = False
+        RemoveHandler tb.KeyPress, AddressOf Evaluation_Validating_KeyPress
         AddHandler tb.KeyPress, AddressOf Evaluation_Validating_KeyPress
     End Sub
 
