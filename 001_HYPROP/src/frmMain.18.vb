@@ -19,9 +19,9 @@ Partial Public Class frmMain
             ' holds three values per row.
             RetentionResultCurve1.PeData.Points = Data.EVATH.Length / 2
         ElseIf Not Data.EVATH Is Nothing Then
-            ' IIf compares total element counts, not row counts, and then sizes the chart from the
+            ' IIf compares row counts and then sizes the chart from the
             ' chosen array's rows.
-            RetentionResultCurve1.PeData.Points = IIf((Data.EVATH.Length > Data.EVATH_MAN.Length), Data.EVATH.Length / 2, Data.EVATH_MAN.Length / 3)
+            RetentionResultCurve1.PeData.Points = IIf((Data.EVATH.Length / 2 > Data.EVATH_MAN.Length / 3), Data.EVATH.Length / 2, Data.EVATH_MAN.Length / 3)
         End If
 
         For i As Integer = 0 To (Data.EVATH.Length / 2) - 1
@@ -37,7 +37,7 @@ Partial Public Class frmMain
         Next
 
         ' -99999 moves leftover points off the chart so they are hidden.
-        For i As Integer = (Data.EVATH.Length / 2) To RetentionResultCurve1.PeData.Points
+        For i As Integer = (Data.EVATH.Length / 2) To RetentionResultCurve1.PeData.Points - 1
 
             RetentionResultCurve1.PeData.X(1, i) = -99999
             RetentionResultCurve1.PeData.Y(1, i) = -99999
@@ -58,7 +58,7 @@ Partial Public Class frmMain
 
             Next
 
-            For i As Integer = (Data.EVATH_MAN.Length / 3) To RetentionResultCurve1.PeData.Points
+            For i As Integer = (Data.EVATH_MAN.Length / 3) To RetentionResultCurve1.PeData.Points - 1
 
                 RetentionResultCurve1.PeData.X(2, i) = -99999
                 RetentionResultCurve1.PeData.Y(2, i) = -99999
@@ -67,7 +67,7 @@ Partial Public Class frmMain
 
         Else
 
-            For i As Integer = 0 To RetentionResultCurve1.PeData.Points
+            For i As Integer = 0 To RetentionResultCurve1.PeData.Points - 1
 
                 RetentionResultCurve1.PeData.X(2, i) = -99999
                 RetentionResultCurve1.PeData.Y(2, i) = -99999
@@ -103,7 +103,7 @@ Partial Public Class frmMain
 
             Next
 
-            For i As Integer = (CType(Data, HypropData)).EVATH_WP4.GetUpperBound(0) + 1 To RetentionResultCurve1.PeData.Points
+            For i As Integer = (CType(Data, HypropData)).EVATH_WP4.GetUpperBound(0) + 1 To RetentionResultCurve1.PeData.Points - 1
 
                 RetentionResultCurve1.PeData.X(5, i) = -99999
                 RetentionResultCurve1.PeData.Y(5, i) = -99999
@@ -112,7 +112,7 @@ Partial Public Class frmMain
 
         Else
 
-            For i As Integer = 0 To RetentionResultCurve1.PeData.Points
+            For i As Integer = 0 To RetentionResultCurve1.PeData.Points - 1
 
                 RetentionResultCurve1.PeData.X(5, i) = -99999
                 RetentionResultCurve1.PeData.Y(5, i) = -99999
@@ -149,7 +149,7 @@ Partial Public Class frmMain
         If Data.EVAK_MAN Is Nothing Then
             ConductivityResultCurve1.PeData.Points = Data.EVAK.Length / 2
         Else
-            ConductivityResultCurve1.PeData.Points = IIf((Data.EVAK.Length > Data.EVAK_MAN.Length), Data.EVAK.Length / 2, Data.EVAK_MAN.Length / 3)
+            ConductivityResultCurve1.PeData.Points = IIf((Data.EVAK.Length / 2 > Data.EVAK_MAN.Length / 3), Data.EVAK.Length / 2, Data.EVAK_MAN.Length / 3)
         End If
 
         For i As Integer = 0 To ((Data.EVAK.Length / 2)) - 1
@@ -161,7 +161,7 @@ Partial Public Class frmMain
 
         Next
 
-        For i As Integer = (Data.EVAK.Length / 2) To ConductivityResultCurve1.PeData.Points
+        For i As Integer = (Data.EVAK.Length / 2) To ConductivityResultCurve1.PeData.Points - 1
 
             ConductivityResultCurve1.PeData.X(1, i) = -99999
             ConductivityResultCurve1.PeData.Y(1, i) = -99999
@@ -179,7 +179,7 @@ Partial Public Class frmMain
 
             Next
 
-            For i As Integer = (Data.EVAK_MAN.Length / 3) To ConductivityResultCurve1.PeData.Points
+            For i As Integer = (Data.EVAK_MAN.Length / 3) To ConductivityResultCurve1.PeData.Points - 1
 
                 ConductivityResultCurve1.PeData.X(2, i) = -99999
                 ConductivityResultCurve1.PeData.Y(2, i) = -99999
@@ -188,7 +188,7 @@ Partial Public Class frmMain
 
         Else
 
-            For i As Integer = 0 To ConductivityResultCurve1.PeData.Points
+            For i As Integer = 0 To ConductivityResultCurve1.PeData.Points - 1
 
                 ConductivityResultCurve1.PeData.X(2, i) = -99999
                 ConductivityResultCurve1.PeData.Y(2, i) = -99999
@@ -257,7 +257,7 @@ Partial Public Class frmMain
 
         Next
 
-        For i As Integer = (Data.EVATHK.Length / 2) To KThetaResultCurve1.PeData.Points
+        For i As Integer = (Data.EVATHK.Length / 2) To KThetaResultCurve1.PeData.Points - 1
 
             KThetaResultCurve1.PeData.X(1, i) = -99999
             KThetaResultCurve1.PeData.Y(1, i) = -99999
