@@ -313,6 +313,7 @@ Partial Public Class frmMain
         If furtherparametersConRet.DialogResult = Windows.Forms.DialogResult.OK Then
             Evaluation_OutOfDate(hd)
         End If
+        furtherparametersConRet.Dispose()
     End Sub
 
     Private Sub mnuUpdate_Evaluation_Click(sender As System.Object, e As System.EventArgs) Handles mnuUpdate_Evaluation.Click
