@@ -194,12 +194,12 @@ Partial Public Class frmMain
                         End If
                     Next
 
-                    For i = CType(Data, HypropData).EVATH_WP4.GetUpperBound(0) + 1 To Me.RetentionResultCurve2.PeData.Points
+                    For i = CType(Data, HypropData).EVATH_WP4.GetUpperBound(0) + 1 To Me.RetentionResultCurve2.PeData.Points - 1
                         Me.RetentionResultCurve2.PeData.X(5, i) = -99999
                         Me.RetentionResultCurve2.PeData.Y(5, i) = -99999
                     Next
                 Else
-                    For i = 0 To Me.RetentionResultCurve2.PeData.Points
+                    For i = 0 To Me.RetentionResultCurve2.PeData.Points - 1
                         Me.RetentionResultCurve2.PeData.X(5, i) = -99999
                         Me.RetentionResultCurve2.PeData.Y(5, i) = -99999
                     Next
@@ -302,7 +302,7 @@ Partial Public Class frmMain
                     End If
                 Next
 
-                For i = count To Me.RetentionResultCurve2.PeData.Points - 1
+                For i = count To Me.ConductivityResultCurve2.PeData.Points - 1
                     Me.ConductivityResultCurve2.PeData.X(2, i) = -99999
                     Me.ConductivityResultCurve2.PeData.Y(2, i) = -99999
                 Next
@@ -318,9 +318,9 @@ Partial Public Class frmMain
 
         If Not (Data.HYDF Is Nothing) AndAlso Not (Data.EVATH Is Nothing) AndAlso Not (Data.EVATHK Is Nothing) Then
             If Not (Data.EVATHK Is Nothing) Then
-                Me.ConductivityResultCurve2.PeData.Points = IIf(Data.HYDF.Length / 4 >= Data.EVATHK.Length / 2, Data.HYDF.Length / 4, Data.EVATHK.Length / 2)
+                Me.KThetaResultCurve2.PeData.Points = IIf(Data.HYDF.Length / 4 >= Data.EVATHK.Length / 2, Data.HYDF.Length / 4, Data.EVATHK.Length / 2)
             Else
-                Me.ConductivityResultCurve2.PeData.Points = Data.HYDF.Length / 4
+                Me.KThetaResultCurve2.PeData.Points = Data.HYDF.Length / 4
             End If
 
             Charts.FormatKThetaResultChart(Me.KThetaResultCurve2, True)
@@ -366,7 +366,7 @@ Partial Public Class frmMain
                     End If
                 Next
 
-                For i = count To Me.ConductivityResultCurve2.PeData.Points - 1
+                For i = count To Me.KThetaResultCurve2.PeData.Points - 1
                     Me.KThetaResultCurve2.PeData.X(1, i) = -99999
                     Me.KThetaResultCurve2.PeData.Y(1, i) = -99999
                 Next
@@ -378,7 +378,7 @@ Partial Public Class frmMain
                     Me.KThetaResultCurve2.PeColor.PointColors(1, i) = Charts.ColorTable(0)
                 Next
 
-                For i = i To Me.ConductivityResultCurve2.PeData.Points - 1
+                For i = i To Me.KThetaResultCurve2.PeData.Points - 1
                     Me.KThetaResultCurve2.PeData.X(1, i) = -99999
                     Me.KThetaResultCurve2.PeData.Y(1, i) = -99999
                 Next
