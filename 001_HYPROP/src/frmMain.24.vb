@@ -132,6 +132,7 @@ Partial Public Class frmMain
         ' A new thread is created on every click because a thread can be started only once.
         ShowWaitForm = New Thread(AddressOf _ShowWaitForm)
 
+        Try
         If Not hd Is Nothing Then
 
             If hd.wk = 0.0 Then
@@ -175,7 +176,8 @@ Partial Public Class frmMain
             fit.IsSaved = False
             SaveStatusChanged(fit)
         End If
-
+        Finally
+        ShowWaitForm.Abort()
         sender.Enabled = True
 
         Try
@@ -185,6 +187,7 @@ Partial Public Class frmMain
         End Try
 
         Me.Cursor = Cursors.Default
+        End Try
         Application.DoEvents()
     End Sub
 
