@@ -315,11 +315,14 @@ Partial Public Class frmMain
         ' The first comma-separated item of the control's Tag names an embedded image
         ' "HYPROP.<name>.gif".
         Dim str1 As String = Split(e.AssociatedControl.Tag, ",")(0)
-        Dim img1 As Image = Image.FromStream(thisExe.GetManifestResourceStream("HYPROP." & str1 & ".gif"))
+        Using s As System.IO.Stream = thisExe.GetManifestResourceStream("HYPROP." & str1 & ".gif")
+            Using img1 As Image = Image.FromStream(s)
 
-        Dim r As New Rectangle(5, 5, img1.Width, img1.Height)
+                Dim r As New Rectangle(5, 5, img1.Width, img1.Height)
 
-        e.Graphics.DrawImage(img1, p)
+                e.Graphics.DrawImage(img1, p)
+            End Using
+        End Using
 
     End Sub
 
@@ -338,6 +341,7 @@ Partial Public Class frmMain
             ' The size is the image size plus a 10 px margin, with the height at least 50. For
             ' example, a 30 px high image gives 40, which is raised to 50.
             Dim height As Integer = img.Height + 10
+            img.Dispose()
 
             If height < 50 Then
                 height = 50
@@ -388,7 +392,7 @@ Partial Public Class frmMain
                 ' "fitted means empty" rule.
                 CType(sender, DataGridView).Rows(e.RowIndex).Cells(2).Value = CType(sender, DataGridView).Rows(e.RowIndex).Cells(0).Tag
                 CType(sender, DataGridView).RefreshEdit()
-            ElseIf CType(sender, DataGridView).Rows(e.RowIndex).Cells(0).Value = True AndAlso CType(sender, DataGridView).Rows(e.RowIndex).Cells(2).Value <> "" Then
+            ElseIf CType(sender, DataGridView).Rows(e.RowIndex).Cells(0).Value = True AndAlso CStr(CType(sender, DataGridView).Rows(e.RowIndex).Cells(2).Value) <> "" Then
                 CType(sender, DataGridView).Rows(e.RowIndex).Cells(2).Value = ""
                 CType(sender, DataGridView).RefreshEdit()
             End If
@@ -399,10 +403,15 @@ Partial Public Class frmMain
     Private Sub dgvRetention_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvRetention.EditingControlShowing, dgvConductivity.EditingControlShowing
         ' Numeric key filtering is attached only to the value, min and max columns. The unit and
         ' name columns accept any text.
-        If (dgvRetention.CurrentCell.ColumnIndex = 2 Or dgvRetention.CurrentCell.ColumnIndex = 3 Or dgvRetention.CurrentCell.ColumnIndex = 4) And e.Control IsNot Nothing Then
-            Dim tb As TextBox = DirectCast(e.Control, TextBox)
-            AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
-            AddHandler tb.TextChanged, AddressOf Textbox_TextChanged
+        Dim dgv As DataGridView = CType(sender, DataGridView)
+        Dim tb As TextBox = TryCast(e.Control, TextBox)
+        If tb IsNot Nothing Then
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler tb.TextChanged, AddressOf Textbox_TextChanged
+            If dgv.CurrentCell IsNot Nothing AndAlso (dgv.CurrentCell.ColumnIndex = 2 Or dgv.CurrentCell.ColumnIndex = 3 Or dgv.CurrentCell.ColumnIndex = 4) Then
+                AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
+                AddHandler tb.TextChanged, AddressOf Textbox_TextChanged
+            End If
         End If
     End Sub
 
@@ -508,16 +517,16 @@ Partial Public Class frmMain
             Dim blnFittingOutOfDate As Boolean = False
             If fit IsNot Nothing Then 'Fitting Tool not Evaluation tool
                 Fitting_OutOfDate(fit)
-                ' A change in wk marks the fit as out of date. In that case the conductivity rows
+                ' wk turning zero or nonzero marks the fit as out of date. In that case the conductivity rows
                 ' are not restored below.
-                If blnOldFit <> fit.wk Then blnFittingOutOfDate = True
+                If blnOldFit <> (fit.wk <> 0) Then blnFittingOutOfDate = True
             Else
                 If TypeOf hdib Is HypropData Then
                     Evaluation_OutOfDate(hdib)
                 ElseIf TypeOf hdib Is HypropDataIteration Then
                     Fitting_OutOfDate(hdib)
                 End If
-                If blnOldFit <> hdib.wk Then blnFittingOutOfDate = True
+                If blnOldFit <> (hdib.wk <> 0) Then blnFittingOutOfDate = True
             End If
 
             ' Only fixed (unchecked) rows get their previous flag and value written back. Fitted
@@ -537,6 +546,7 @@ Partial Public Class frmMain
             Next
 
         End If
+        frm.Dispose()
 
         ' The button is shown in bold when the optimization settings differ from the defaults.
         If hdib.IsOptimizationparameterFittingDefault Then
@@ -567,6 +577,7 @@ Partial Public Class frmMain
         If hdib.OUTKORR IsNot Nothing Then
             frm = New frmCorrelationMatrix(hdib)
             frm.ShowDialog()
+            frm.Dispose()
         Else
             MsgBox(My.Resources.NoDataAvailable, MsgBoxStyle.OkOnly & MsgBoxStyle.Critical, Nothing)
         End If
