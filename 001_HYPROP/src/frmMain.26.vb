@@ -55,13 +55,13 @@ Partial Public Class frmMain
                 ' An estimate at or below its lower limit has its 2.5% cell replaced by that
                 ' limit, and both that cell and the estimate are marked with "*".
                 If hdb.PARUNCERT(param, 1) <= hdb.LOWBON(param) Then
-                    paruncertstring(count, 1) = hdb.LOWBON(param).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture) & "*"
+                    paruncertstring(count, 1) = If(paruncertstring(count, 0) Like "pF_dry", Math.Log10(hdb.LOWBON(param)), hdb.LOWBON(param)).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture) & "*"
                     paruncertstring(count, 2) = paruncertstring(count, 2) & "*"
                 End If
                 ' The same marking applies at the upper limit; a parameter that touches both
                 ' limits gets "**" on its estimate.
                 If hdb.PARUNCERT(param, 1) >= hdb.UPBON(param) Then
-                    paruncertstring(count, 3) = hdb.UPBON(param).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture) & "*"
+                    paruncertstring(count, 3) = If(paruncertstring(count, 0) Like "pF_dry", Math.Log10(hdb.UPBON(param)), hdb.UPBON(param)).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture) & "*"
                     paruncertstring(count, 2) = paruncertstring(count, 2) & "*"
                 End If
                 count = count + 1
@@ -70,8 +70,8 @@ Partial Public Class frmMain
                 paruncertstring(count, 0) = dgvConductivity.Rows(i).Cells(1).Value
                 param = dgvConductivity.Rows(i).Cells(2).Tag - 1
                 If dgvConductivity.Rows(i).Cells(0).Value = True Then
-                    paruncertstring(count, 1) = hdb.PARUNCERT(param, 0).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.InvariantCulture)
-                    paruncertstring(count, 3) = hdb.PARUNCERT(param, 2).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.InvariantCulture)
+                    paruncertstring(count, 1) = hdb.PARUNCERT(param, 0).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture)
+                    paruncertstring(count, 3) = hdb.PARUNCERT(param, 2).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture)
                 End If
                 paruncertstring(count, 2) = hdb.PARUNCERT(param, 1).ToString(" 0.00000E+00;-0.00000E+00;", CultureInfo.CurrentCulture)
                 If hdb.PARUNCERT(param, 1) <= hdb.LOWBON(param) Then
@@ -86,6 +86,7 @@ Partial Public Class frmMain
             Next
             formParUncert = New frmParameterUncertainties(paruncertstring)
             formParUncert.ShowDialog()
+            formParUncert.Dispose()
         Else
             MsgBox(My.Resources.NoDataAvailable, MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
         End If
