@@ -67,14 +67,14 @@ Partial Public Class frmMain
         For i As Integer = 1 To 10
             'check if the selected data set is not null and
             'if the filename and or the output path has a field for info value input
-            If currentData.Notes IsNot Nothing AndAlso LikeString(txtFolderExport.Text, "*<Cell" & i & ">*") AndAlso ((currentData.Notes.Length) / 2 >= i) Then
-                folder = Replace(folder, "<Cell" & i & ">", Trim(currentData.Notes(0, 1)))
+            If currentData IsNot Nothing AndAlso currentData.Notes IsNot Nothing AndAlso LikeString(txtFolderExport.Text, "*<Cell" & i & ">*") AndAlso ((currentData.Notes.Length) / 2 >= i) Then
+                folder = Replace(folder, "<Cell" & i & ">", Trim(currentData.Notes(i - 1, 1)))
             ElseIf LikeString(txtFolderExport.Text, "*<Cell" & i & ">*") Then
                 'set empty text if no data for the field exists
                 folder = Replace(folder, "<Cell" & i & ">", "")
             End If
-            If currentData.Notes IsNot Nothing AndAlso LikeString(txtExportFilenameFormat.Text, "*<Cell" & i & ">*") AndAlso ((currentData.Notes.Length) / 2 >= i) Then
-                postfix = Replace(postfix, "<Cell" & i & ">", Trim(currentData.Notes(0, 1)))
+            If currentData IsNot Nothing AndAlso currentData.Notes IsNot Nothing AndAlso LikeString(txtExportFilenameFormat.Text, "*<Cell" & i & ">*") AndAlso ((currentData.Notes.Length) / 2 >= i) Then
+                postfix = Replace(postfix, "<Cell" & i & ">", Trim(currentData.Notes(i - 1, 1)))
             ElseIf LikeString(txtExportFilenameFormat.Text, "*<Cell" & i & ">*") Then
                 'set empty text if no data for the field exists
                 postfix = Replace(postfix, "<Cell" & i & ">", "")
@@ -638,12 +638,12 @@ Partial Public Class frmMain
                 Dim exportSizeX As String = Split(My.Settings.ExportSizeChart, ":")(0)
                 Dim exportSizeY As String = Split(My.Settings.ExportSizeChart, ":")(1)
 
+                Try
                 ' Retention chart
                 If ckbRetention.Checked Then
                     ' The bottom title and large font are set only for the PNG and are reset right
                     ' after. The order set, export, reset must hold, or the on-screen chart keeps
-                    ' the export look. An exception in PngToFile skips the reset, because nothing
-                    ' here catches it.
+                    ' the export look. When PngToFile throws, the Catch below resets every chart.
                     RetentionResultCurve2.PeString.MultiBottomTitles(0) = "www.renvador.example||" & postfix
                     RetentionResultCurve2.PeFont.FontSize = Gigasoft.ProEssentials.Enums.FontSize.Large
                     Me.RetentionResultCurve2.PeFunction.Image.PngToFile(exportSizeX, exportSizeY, folder & postfix & "_Retention.png")
@@ -693,6 +693,19 @@ Partial Public Class frmMain
                     FormatScalesGraph.PeFont.FontSize = Gigasoft.ProEssentials.Enums.FontSize.Medium
                     txtHistory.Text += folder & postfix & "_Weight.png " & My.Resources.created & vbCrLf
                 End If
+                Catch exc As Exception
+                    For Each chart As Gigasoft.ProEssentials.Pesgo In {RetentionResultCurve2, ConductivityResultCurve2, KThetaResultCurve2, FormatTensionGraph, FormatScalesGraph}
+                        chart.PeString.MultiBottomTitles(0) = ""
+                        chart.PeFont.FontSize = Gigasoft.ProEssentials.Enums.FontSize.Medium
+                    Next
+                    MsgBox(exc.Message & vbCrLf & My.Resources.PleaseCorrectTheError, vbOKOnly + vbCritical)
+                    DirectCast(sender, Button).Enabled = True
+                    Me.Cursor = Cursors.Default
+                    Application.DoEvents()
+                    'set the original culture settings for the current thread
+                    System.Threading.Thread.CurrentThread.CurrentCulture = newCultureInfo
+                    Exit Sub
+                End Try
             End If
         End If
 
