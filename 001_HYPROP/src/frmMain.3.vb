@@ -144,9 +144,7 @@ Partial Public Class frmMain
             Me.Invoke(d, args)
         Else
 
-            ' Add menu item to main menu
-            Dim newItem As New ToolStripMenuItem
-            Me.msMenu.Items.Add(newItem)
+            ' Show the menu item on the main menu
             With Me.mnuAutoUpdate
                 .Alignment = ToolStripItemAlignment.Right
                 .Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -207,10 +205,11 @@ Partial Public Class frmMain
             Dim bm48x48 As New Bitmap(48, 48)
             Using g As Graphics = Graphics.FromImage(bm48x48)
                 g.Clear(Color.White)
-                Dim myPen As New Pen(Charts.ColorTable(i), 6)
-                ' The 6-pixel pen is centred on the 28-pixel circle at 10, so the ring spans
-                ' pixels 7 to 41 and fits inside 48.
-                g.DrawEllipse(myPen, 10, 10, 28, 28)
+                Using myPen As New Pen(Charts.ColorTable(i), 6)
+                    ' The 6-pixel pen is centred on the 28-pixel circle at 10, so the ring spans
+                    ' pixels 7 to 41 and fits inside 48.
+                    g.DrawEllipse(myPen, 10, 10, 28, 28)
+                End Using
             End Using
             If i = 0 Then
                 ' Add bitmap as custom icon to the folder viewer, remember first icon index
@@ -218,6 +217,7 @@ Partial Public Class frmMain
             Else
                 FolderViewer.AddCustomIcon(System.Drawing.Icon.FromHandle(bm48x48.GetHicon()))
             End If
+            bm48x48.Dispose()
         Next
 
 
@@ -368,7 +368,7 @@ Partial Public Class frmMain
             If My.Settings.Language = "de" Then
                 strDateTime = "dd.MM.yy HH:mm:ss"
             Else
-                strDateTime = "dd/MM/yy hh:mm:ss"
+                strDateTime = "dd/MM/yy HH:mm:ss"
             End If
         End If
 
