@@ -223,12 +223,12 @@ Partial Public Class frmMain
                     fi = New FileInfo(Path.GetDirectoryName(FolderViewer.SelectedNode.Parent.Path) & "\" & hd.SampleName)
                     di = New DirectoryInfo(Path.GetDirectoryName(FolderViewer.SelectedNode.Parent.Path) & "\" & hd.SampleName)
                 Else
-                    fi = New FileInfo(hd.FileName)
-                    di = New DirectoryInfo(hd.FileName)
+                    fi = New FileInfo(FolderViewer.SelectedNode.Parent.Path)
+                    di = New DirectoryInfo(FolderViewer.SelectedNode.Parent.Path)
                 End If
             Else
                 fi = New FileInfo(hd.FileName)
-                di = New DirectoryInfo(hd.FileName)
+                di = fi.Directory
             End If
 
             ' The dialog starts in that directory only if it exists; otherwise no start directory
@@ -341,7 +341,7 @@ Partial Public Class frmMain
 
         ' The text is converted to the numeric property when it is assigned, and the effective
         ' volume is shown again rounded to a whole number.
-        If txtA.Text <> "" AndAlso txtA.Text <> hdTemp.A Then
+        If txtA.Text <> "" AndAlso IsNumeric(txtA.Text) AndAlso txtA.Text <> hdTemp.A Then
             hdTemp.IsSaved = False
             mnuSave.Enabled = True
             hdTemp.A = txtA.Text
@@ -361,7 +361,7 @@ Partial Public Class frmMain
             hdTemp = fit
         End If
 
-        If txtZcol.Text <> "" AndAlso txtZcol.Text <> hdTemp.Zcol Then
+        If txtZcol.Text <> "" AndAlso IsNumeric(txtZcol.Text) AndAlso txtZcol.Text <> hdTemp.Zcol Then
             hdTemp.IsSaved = False
             mnuSave.Enabled = True
             hdTemp.Zcol = txtZcol.Text
@@ -383,7 +383,7 @@ Partial Public Class frmMain
             hdTemp = fit
         End If
 
-        If txtZ1.Text <> "" AndAlso txtZ1.Text <> hdTemp.Z1 Then
+        If txtZ1.Text <> "" AndAlso IsNumeric(txtZ1.Text) AndAlso txtZ1.Text <> hdTemp.Zcol - hdTemp.Z1 Then
             hdTemp.IsSaved = False
             mnuSave.Enabled = True
             ' Z1 is stored as Zcol minus the entered value. For example, Zcol 5.0 and an entry of
