@@ -43,6 +43,7 @@ Partial Public Class frmMain
       ' ShowDialog(Me) makes the update dialog modal to this form. Any error while opening it is
       ' ignored and the main form stays usable.
       frmUpdates.ShowDialog(Me)
+      frmUpdates.Dispose()
     Catch ex As Exception
     End Try
   End Sub
@@ -70,7 +71,7 @@ Partial Public Class frmMain
       End If
 
       ' An empty box is ignored, so clearing a field keeps the previously stored value.
-      If (txtZ2.Text <> "") AndAlso (txtZ2.Text <> temp.Z2) Then
+      If (txtZ2.Text <> "") AndAlso IsNumeric(txtZ2.Text) AndAlso (txtZ2.Text <> temp.Zcol - temp.Z2) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
         ' The box holds a distance measured from Zcol, not Z2 itself. For example, Zcol 5 and an
@@ -96,7 +97,7 @@ Partial Public Class frmMain
         temp = fit
       End If
 
-      If (txtMK_Weight.Text <> "") AndAlso (txtMK_Weight.Text <> temp.MK_Weight) Then
+      If (txtMK_Weight.Text <> "") AndAlso IsNumeric(txtMK_Weight.Text) AndAlso (txtMK_Weight.Text <> temp.MK_Weight) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
         temp.MK_Weight = txtMK_Weight.Text
@@ -120,7 +121,7 @@ Partial Public Class frmMain
       End If
 
 
-      If (txtSoilsamplering_Weight.Text <> "") AndAlso (txtSoilsamplering_Weight.Text <>
+      If (txtSoilsamplering_Weight.Text <> "") AndAlso IsNumeric(txtSoilsamplering_Weight.Text) AndAlso (txtSoilsamplering_Weight.Text <>
         temp.Soilsamplering_Weight) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
@@ -135,6 +136,7 @@ Partial Public Class frmMain
       ' Tab page 0 uses image 0 when a weight is present and image 5 when it is empty. An empty
       ' box leaves the stored weight unchanged but still shows the error.
       If txtSoilsamplering_Weight.Text <> "" Then
+        ErrorProvider.SetError(txtSoilsamplering_Weight, "")
         tabMain.TabPages(0).ImageIndex = 0
       Else
 
@@ -156,7 +158,7 @@ Partial Public Class frmMain
         temp = fit
       End If
 
-      If (txtsigma_w.Text <> "") AndAlso (txtsigma_w.Text <> temp.sigma_w) Then
+      If (txtsigma_w.Text <> "") AndAlso IsNumeric(txtsigma_w.Text) AndAlso (txtsigma_w.Text <> temp.sigma_w) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
         temp.sigma_w = txtsigma_w.Text
@@ -179,7 +181,7 @@ Partial Public Class frmMain
         temp = fit
       End If
 
-      If (txtsigma_h.Text <> "") AndAlso (txtsigma_h.Text <> temp.sigma_h) Then
+      If (txtsigma_h.Text <> "") AndAlso IsNumeric(txtsigma_h.Text) AndAlso (txtsigma_h.Text <> temp.sigma_h) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
         temp.sigma_h = txtsigma_h.Text
@@ -202,7 +204,7 @@ Partial Public Class frmMain
         temp = fit
       End If
 
-      If (txtBubbelPointTop.Text <> "") AndAlso (txtBubbelPointTop.Text <> temp.BubbelPointTop) Then
+      If (txtBubbelPointTop.Text <> "") AndAlso IsNumeric(txtBubbelPointTop.Text) AndAlso (txtBubbelPointTop.Text <> temp.BubbelPointTop) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
         temp.BubbelPointTop = txtBubbelPointTop.Text
@@ -225,7 +227,7 @@ Partial Public Class frmMain
         temp = fit
       End If
 
-      If (txtDensitySoildSubstance.Text <> "") AndAlso (txtDensitySoildSubstance.Text <> temp.DensitySoildSubstance) _
+      If (txtDensitySoildSubstance.Text <> "") AndAlso IsNumeric(txtDensitySoildSubstance.Text) AndAlso (txtDensitySoildSubstance.Text <> temp.DensitySoildSubstance) _
         Then
         temp.IsSaved = False
         mnuSave.Enabled = True
@@ -249,7 +251,7 @@ Partial Public Class frmMain
         temp = fit
       End If
 
-      If (txtBubbelPointBottom.Text <> "") AndAlso (txtBubbelPointBottom.Text <> temp.BubbelPointBottom) Then
+      If (txtBubbelPointBottom.Text <> "") AndAlso IsNumeric(txtBubbelPointBottom.Text) AndAlso (txtBubbelPointBottom.Text <> temp.BubbelPointBottom) Then
         temp.IsSaved = False
         mnuSave.Enabled = True
         temp.BubbelPointBottom = txtBubbelPointBottom.Text
