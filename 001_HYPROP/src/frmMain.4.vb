@@ -344,6 +344,8 @@ Partial Public Class frmMain
         Catch exp As Exception
 
             Me.Cursor = Cursors.Default
+            Main_New()
+            MsgBox(exp.Message, MsgBoxStyle.Exclamation)
 
         Finally
 
