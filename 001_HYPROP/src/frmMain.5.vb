@@ -362,8 +362,9 @@ Partial Public Class frmMain
     Private Sub mnuInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInfo.Click
         ' The about screen is modal and owned by this form, so the main window is blocked until it
         ' closes.
-        Dim frmSplashScreen As New frmSplashScreen(True)
-        frmSplashScreen.ShowDialog(Me)
+        Using frmSplashScreen As New frmSplashScreen(True)
+            frmSplashScreen.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub SetLanguage(ByVal TwoLetterISOLanguageName As String)
