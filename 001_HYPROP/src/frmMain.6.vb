@@ -64,6 +64,7 @@ Partial Public Class frmMain
     Private Sub mnuPreferences_Click(sender As System.Object, e As System.EventArgs) Handles mnuPreferences.Click
         Dim frm As New frmPreferences
         frm.ShowDialog()
+        frm.Dispose()
         ' Settings may have changed in the dialog, so access rights and the recent-file menu are
         ' applied again after it closes.
         SetUserAccess(My.Settings.AccessRights)
@@ -117,6 +118,7 @@ Partial Public Class frmMain
                 ' DoEvents lets the disabled form and the wait cursor paint before the long export
                 ' loop blocks the UI thread.
                 Application.DoEvents()
+                Try
 
                 'Export files
                 For Each f As String In Files
@@ -158,9 +160,11 @@ Partial Public Class frmMain
                 'Info for success
                 MsgBox(Replace(My.Resources.ExportWasSuccessful_YouFindTheFilesIn, "<FOLDER>", vbNewLine & FileName), MsgBoxStyle.Information)
 
-                Me.Enabled = True
-                Me.Cursor = Cursors.Default
-                Application.DoEvents()
+                Finally
+                    Me.Enabled = True
+                    Me.Cursor = Cursors.Default
+                    Application.DoEvents()
+                End Try
             End If
         End If
     End Sub
@@ -214,7 +218,7 @@ Partial Public Class frmMain
                 Next
 
                 'Save file
-                If hdi IsNot Nothing Then
+                If hdi.HypropData IsNot Nothing Then
                     fi = New FileInfo(FileName)
                     ' The sample name is the target file name without its extension, e.g.
                     ' Site3.bhdix -> Site3.
@@ -265,6 +269,7 @@ Partial Public Class frmMain
             'Write data
             For Each File In Files
                 Data = HypropData.LoadBinary(File)
+                If Data Is Nothing Then Continue For
                 OutputData &= Data.FileName _
                                 & vbTab & Data.SampleName _
                                 & vbTab & Data.VolumeCorrection _
@@ -383,7 +388,11 @@ Partial Public Class frmMain
 
                     hd = hdi.HypropData(messung)
 
-                    Log &= counter & ";" & hd.SampleName & ";" & hd.Notes.GetValue(0, 1) & ";" & hdi.SampleName
+                    If hd.Notes IsNot Nothing Then
+                        Log &= counter & ";" & hd.SampleName & ";" & hd.Notes.GetValue(0, 1) & ";" & hdi.SampleName
+                    Else
+                        Log &= counter & ";" & hd.SampleName & ";-;" & hdi.SampleName
+                    End If
                     If hd.EVATH_MAN IsNot Nothing Then
                         Log &= ";" & hd.EVATH_MAN.Length / 2
                     Else
