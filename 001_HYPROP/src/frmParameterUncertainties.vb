@@ -22,7 +22,7 @@ Public Class frmParameterUncertainties
         Dim oRow As DataGridViewRow
         Dim oCell As DataGridViewCell
         For i = 0 To 3
-            oColumn = New DataGridViewColumn
+            oColumn = New DataGridViewTextBoxColumn
             oColumn.Name = i & "Name"
             oColumn.HeaderText = strColumns(i)
             oColumn.Width = IIf(i = 0, 80, 100)
