@@ -37,7 +37,9 @@ Public Class frmSplashScreen
     ''' </summary>
     Protected Overrides Sub OnPaintBackground(pevent As System.Windows.Forms.PaintEventArgs)
         Dim g As Drawing.Graphics = pevent.Graphics
-        g.DrawImage(My.Resources.Resources.StartScreen_Hyprop_Fit, New Drawing.Rectangle(0, 0, Me.Width, Me.Height))
+        Using img As Drawing.Image = My.Resources.Resources.StartScreen_Hyprop_Fit
+            g.DrawImage(img, New Drawing.Rectangle(0, 0, Me.Width, Me.Height))
+        End Using
     End Sub
 
     Private Sub frmSplashScreen_MouseClick(sender As Object, e As MouseEventArgs) Handles Me.MouseClick, _
