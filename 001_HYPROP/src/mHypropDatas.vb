@@ -524,7 +524,7 @@ Public Class HypropDataIteration
     Public Shared Function LoadBinary(ByVal File As String) As HypropDataIteration
         Dim B As BinaryFormatter
         Dim H As HypropDataIteration
-        Dim aFileStream As FileStream
+        Dim aFileStream As FileStream = Nothing
         Dim NoMan1100 As Boolean
         Try
 
@@ -634,6 +634,7 @@ Public Class HypropDataIteration
             End If
             Return H
         Catch ex As Exception
+            If aFileStream IsNot Nothing Then aFileStream.Close()
             MsgBox(Replace("Fehler bei Öffnen der Datei '<NAME>'", "<NAME>", File) & vbNewLine & ex.Message, MsgBoxStyle.Critical)
             Return Nothing
         End Try
@@ -642,7 +643,7 @@ Public Class HypropDataIteration
 
     Public Function SaveBinary(ByVal File As String, ByRef data As HypropDataIteration) As Boolean
         Dim B As BinaryFormatter
-        Dim aFileStream As FileStream
+        Dim aFileStream As FileStream = Nothing
         Try
             aFileStream = New FileStream(File, FileMode.Create)
             B = New BinaryFormatter
@@ -656,6 +657,7 @@ Public Class HypropDataIteration
             data.FileName = File
             Return True
         Catch ex As Exception
+            If aFileStream IsNot Nothing Then aFileStream.Close()
             MsgBox(Replace("Fehler bei Speichern der Datei '<NAME>'", "<NAME>", File) & vbNewLine & ex.Message, MsgBoxStyle.Critical)
             data.IsSaved = False
             Return False
