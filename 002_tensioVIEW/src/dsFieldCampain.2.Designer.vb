@@ -455,7 +455,7 @@ Partial Public Class dsFieldCampain
             Me._columnEC_5_WG.ExtendedProperties.Add("Generator_ColumnVarNameInTable", "_columnEC_5_WG")
             Me._columnEC_5_WG.ExtendedProperties.Add("Generator_UserColumnName", "EC-5_WG")
             MyBase.Columns.Add(Me._columnEC_5_WG)
-            Me.columnTension2.Caption = "Tension1"
+            Me.columnTension2.Caption = "Tension2"
             Me.columnVisible.AllowDBNull = false
             Me.columnVisible.DefaultValue = true
         End Sub
