@@ -401,7 +401,7 @@ Partial Public Class dsFieldCampain
             ' order stay unchanged.
             Me.columnpf.Caption = "PMEAN"
             Me.columntheta.Caption = "WCMEAN"
-            Me.columnK.Caption = "WCMEAN"
+            Me.columnK.Caption = "K"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
