@@ -511,6 +511,7 @@ Partial Public Class frmMain
         ' Only a confirmed dialog marks the measurement out of date. Cancel leaves the state
         ' untouched.
         If frmParameters.DialogResult = DialogResult.OK Then Measurement_OutOfDate(hd)
+        frmParameters.Dispose()
     End Sub
 
     Private Sub mnuOptimizationParametersMeasurments_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOptimizationParametersMeasurments.VisibleChanged
