@@ -480,7 +480,7 @@ Partial Public Class dsFieldCampain
             MyBase.Columns.Add(Me.columnModel)
             Me.columnBusAdress.AllowDBNull = false
             Me.columnSubAdress.AllowDBNull = false
-            Me.columnCOND.Caption = "WCMEAN"
+            Me.columnCOND.Caption = "COND"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

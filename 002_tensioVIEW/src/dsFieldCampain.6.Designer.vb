@@ -165,13 +165,13 @@ Partial Public Class dsFieldCampain
             MyBase.Columns.Add(Me.columnModel)
             Me.columnBusAdress.AllowDBNull = false
             Me.columnSubAdress.AllowDBNull = false
-            Me.columnWSSQTH.Caption = "PMEAN"
-            Me.columnWSSQK.Caption = "WCMEAN"
-            Me.columnRMSETH.Caption = "WCMEAN"
-            Me.columnRMSELOGK.Caption = "WCMEAN"
-            Me.columnWEIGHTTH.Caption = "WCMEAN"
-            Me.columnWEIGHTK.Caption = "WCMEAN"
-            Me.columnNUMOPT.Caption = "WCMEAN"
+            Me.columnWSSQTH.Caption = "WSSQTH"
+            Me.columnWSSQK.Caption = "WSSQK"
+            Me.columnRMSETH.Caption = "RMSETH"
+            Me.columnRMSELOGK.Caption = "RMSELOGK"
+            Me.columnWEIGHTTH.Caption = "WEIGHTTH"
+            Me.columnWEIGHTK.Caption = "WEIGHTK"
+            Me.columnNUMOPT.Caption = "NUMOPT"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -331,11 +331,11 @@ Partial Public Class dsFieldCampain
             Me.columnEinheit_Leitfähigkeit.DefaultValue = CType("0",String)
             Me.columnEinheit_Matrixpotential.DefaultValue = CType("0",String)
             Me.columnEinheit_SkalierungMatrixpotential.DefaultValue = CType("0",String)
-            Me.columnExport_Verzeichnis.Caption = "Export_Felder_Messwerte"
-            Me.columnExport_Felder_Daten_Ergebnisse.Caption = "Export_Felder_Messwerte"
-            Me.columnExport_Felder_Diagramm_Tension.Caption = "Export_Felder_Messwerte"
-            Me.columnExport_Felder_Diagramm_Gewicht.Caption = "Export_Felder_Messwerte"
-            Me.columnExport_Felder_Diagramm_Retention.Caption = "Export_Felder_Messwerte"
+            Me.columnExport_Verzeichnis.Caption = "Export_Verzeichnis"
+            Me.columnExport_Felder_Daten_Ergebnisse.Caption = "Export_Felder_Daten_Ergebnisse"
+            Me.columnExport_Felder_Diagramm_Tension.Caption = "Export_Felder_Diagramm_Tension"
+            Me.columnExport_Felder_Diagramm_Gewicht.Caption = "Export_Felder_Diagramm_Gewicht"
+            Me.columnExport_Felder_Diagramm_Retention.Caption = "Export_Felder_Diagramm_Retention"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
