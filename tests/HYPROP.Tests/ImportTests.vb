@@ -44,6 +44,20 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub CsvSetChosenByALowerCaseConfigNameWithTabsInItsFieldsImports()
+        Dim FileName As String = Samples.WriteCsvSet(10)
+        Dim Lower As String = FileName.Replace("_Config.csv", "_config.csv")
+        File.Move(FileName, Lower)
+        Dim Tension As String = FileName.Replace("_Config.csv", "_tension.csv")
+        File.WriteAllText(Tension, File.ReadAllText(Tension).Replace(";22.0", vbTab & ";22.0"))
+
+        Dim hd As HypropData = Import.OpenCSVSimple(Lower, ";"c)
+
+        Assert.Equal(Samples.TopTension(9), hd.Tension.TensionTop(9), 2)
+        Assert.EndsWith("Loam.bhd", Lower)
+    End Sub
+
+    <Fact>
     Public Sub FitCsvTurnsPFIntoHeadAndPercentIntoFraction()
         Dim Base As String = Path.Combine(Path.GetTempPath(), "fit-" & Guid.NewGuid().ToString("N"))
         File.WriteAllLines(Base & "_retc.csv", {"pF;theta", "2;35", "3;20"})
