@@ -18,15 +18,15 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub Tester(sender As Object, e As EventArgs) Handles rtxtNote.LostFocus
+    Private Sub rtxtNote_LostFocus(sender As Object, e As EventArgs) Handles rtxtNote.LostFocus
 
     End Sub
 
-    Private Sub Tester2(sender As Object, e As EventArgs) Handles rtxtNote.ModifiedChanged
+    Private Sub rtxtNote_ModifiedChanged(sender As Object, e As EventArgs) Handles rtxtNote.ModifiedChanged
 
     End Sub
 
-    Private Sub Tester3(sender As Object, e As EventArgs) Handles rtxtNote.Leave
+    Private Sub rtxtNote_Leave(sender As Object, e As EventArgs) Handles rtxtNote.Leave
 
 
     End Sub
