@@ -219,6 +219,8 @@ Partial Public Class frmMain
 
         clipboardData = Clipboard.GetDataObject()
 
+        If clipboardData Is Nothing Then Return 0
+
         Dim stringData As String = DirectCast(clipboardData.GetData(DataFormats.Text), String)
 
         If stringData Is Nothing Then Return 0
