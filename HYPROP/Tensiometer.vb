@@ -87,7 +87,7 @@
     Private Function DetectStopPoint(ByVal Tension() As Single) As Date
         Dim m As Single
         Dim DiffVal, M1, M2, M1M2val, Tens As Single
-        Dim mind, i, ex As Integer
+        Dim peakIndex, i, ex As Integer
         Dim dat As Single
         Dim dt As Date
         dat = 4
@@ -96,7 +96,7 @@
         For i = 0 To _Length - 1
             If Tension(i) > m Then
                 m = Tension(i)
-                mind = i
+                peakIndex = i
                 dt = DateTime(i)
             End If
         Next
@@ -105,11 +105,11 @@
         If m <= 1000 Then
             ' Walks back from the peak to the first reading more than dat (4) hours older. ex is
             ' the number of samples spanning that gap.
-            For i = mind To 1 Step -1
+            For i = peakIndex To 1 Step -1
                 ' DateDiff with DateInterval.Hour counts hour boundaries crossed, not elapsed
                 ' fractional hours.
-                If DateDiff(DateInterval.Hour, DateTime(i), DateTime(mind)) > dat Then
-                    ex = mind - i
+                If DateDiff(DateInterval.Hour, DateTime(i), DateTime(peakIndex)) > dat Then
+                    ex = peakIndex - i
                     Exit For
                 End If
             Next
@@ -117,7 +117,7 @@
             If ex <= 0 Then Return Nothing
             ' The lower bound 2 * ex keeps M1 = i - 2 * ex at zero or above. For example, ex = 3
             ' and i = 10 give M2 = 7 and M1 = 4.
-            For i = mind To (2 * ex) Step -1
+            For i = peakIndex To (2 * ex) Step -1
                 M2 = i - ex
                 M1 = M2 - ex
                 ' ToOADate is in days, so both slopes are tension per day. The run stops at the

@@ -499,7 +499,7 @@ Partial Public Class frmMain
         Measurement_OutOfDate(hd)
     End Sub
 
-    Private Sub ToolStripButton29_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUpdate_Measurements.Click
+    Private Sub mnuUpdate_Measurements_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUpdate_Measurements.Click
         Tension_Refresh(hd)
         Weight_Refresh(hd)
     End Sub

@@ -264,7 +264,7 @@ Partial Public Class frmMain
         Call ShowGraphs(Me.mnuDisplayRetentionFitting, Me.spChartFirstFitting, Me.spChartSecondeFitting, Me.mnuDisplayRetentionFitting, Me.mnuDisplayConductivityFitting, Me.mnuDisplayKThetaFitting)
     End Sub
 
-    Public Sub Main_New(ByVal dataI As FittingData)
+    Public Sub Main_New(ByVal fitData As FittingData)
         Main_New()
 
 #If DEBUG Then
@@ -289,7 +289,7 @@ Partial Public Class frmMain
         ' user cannot switch the K-theta chart back on.
         Me.mnuDisplayKThetaFitting.Visible = False
 
-        Information_New(dataI)
+        Information_New(fitData)
         Export_New()
     End Sub
 

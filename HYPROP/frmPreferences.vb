@@ -127,11 +127,11 @@ Public Class frmPreferences
         '-----------------------------------------------------------------------------------------
         'Zugriffsrechte
         '-----------------------------------------------------------------------------------------
-        For Each strItem As Integer In System.Enum.GetValues(GetType(Access))
+        For Each accessLevel As Integer In System.Enum.GetValues(GetType(Access))
             ' The combo text must equal an Access enum name; otherwise the stored level is left as
             ' it was.
-            If cboUserAccessRights.Text = System.Enum.GetName(GetType(Access), strItem).ToString Then
-                My.Settings.AccessRights = strItem
+            If cboUserAccessRights.Text = System.Enum.GetName(GetType(Access), accessLevel).ToString Then
+                My.Settings.AccessRights = accessLevel
                 Exit For
             End If
         Next
