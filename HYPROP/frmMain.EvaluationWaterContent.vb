@@ -257,8 +257,7 @@ Partial Public Class frmMain
             ' minus that, in percent rounded to one decimal. Example: W = 400, V = 250, DSS = 2.65
             ' gives 1 - 150/412.5, which is 63.6 %.
             Dim WC_ini As Single = Math.Round((1 - ((SoilWeight - (DW * SVSR)) / ((DSS - DW) * SVSR))) * 100, 1)
-            CalculateStartWaterContent = WC_ini
-            Return CalculateStartWaterContent
+            Return WC_ini
         Catch ex As Exception
             CalculateStartWaterContent = 0
         End Try

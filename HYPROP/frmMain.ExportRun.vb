@@ -171,10 +171,10 @@ Partial Public Class frmMain
                             If dataTables(x) IsNot Nothing Then
                                 Select Case x
                                     Case 0
-                                        dataExport.Export(CType(dataTables(x), DataTable), folder & postfix & "_Tension.csv", VM.xPort.xpOutputFormat.xpCSV, True, True)
+                                        dataExport.Export(dataTables(x), folder & postfix & "_Tension.csv", VM.xPort.xpOutputFormat.xpCSV, True, True)
                                         txtHistory.Text += folder & postfix & "_Tension.csv " & My.Resources.created & vbCrLf
                                     Case 1
-                                        dataExport.Export(CType(dataTables(x), DataTable), folder & postfix & "_Weight.csv", VM.xPort.xpOutputFormat.xpCSV, True, True)
+                                        dataExport.Export(dataTables(x), folder & postfix & "_Weight.csv", VM.xPort.xpOutputFormat.xpCSV, True, True)
                                         txtHistory.Text += folder & postfix & "_Weight.csv " & My.Resources.created & vbCrLf
                                 End Select
                             End If
@@ -437,7 +437,7 @@ Partial Public Class frmMain
                             End If
 
                             Try
-                                dataExport.Export(CType(currentDataSet, DataSet), folder & postfix & ".csv", VM.xPort.xpOutputFormat.xpCSV, True, True)
+                                dataExport.Export(currentDataSet, folder & postfix & ".csv", VM.xPort.xpOutputFormat.xpCSV, True, True)
                             Catch exc As IOException
                                 MsgBox(exc.Message & vbCrLf & Replace(My.Resources.PleaseExitTheFile, "<NAME>", folder & postfix), vbOKOnly + vbCritical)
                                 DirectCast(sender, Button).Enabled = True
@@ -489,7 +489,7 @@ Partial Public Class frmMain
                             End If
 
                             Try
-                                dataExport.Export(CType(currentDataSet, DataSet), folder & postfix & ".xls", VM.xPort.xpOutputFormat.xpFormattedXLS, True, True)
+                                dataExport.Export(currentDataSet, folder & postfix & ".xls", VM.xPort.xpOutputFormat.xpFormattedXLS, True, True)
                             Catch exc As IOException
                                 MsgBox(exc.Message & vbCrLf & Replace(My.Resources.PleaseExitTheFile, "<NAME>", folder & postfix), vbOKOnly + vbCritical)
                                 DirectCast(sender, Button).Enabled = True
@@ -601,7 +601,7 @@ Partial Public Class frmMain
                                 End If
                             End If
                             Try
-                                dataExport.Export(CType(currentDataSet, DataSet), folder & postfix & ".html", VM.xPort.xpOutputFormat.xpHTMLTable, True, True)
+                                dataExport.Export(currentDataSet, folder & postfix & ".html", VM.xPort.xpOutputFormat.xpHTMLTable, True, True)
                             Catch exc As IOException
                                 MsgBox(exc.Message & vbCrLf & Replace(My.Resources.PleaseExitTheFile, "<NAME>", folder & postfix), vbOKOnly + vbCritical)
                                 DirectCast(sender, Button).Enabled = True

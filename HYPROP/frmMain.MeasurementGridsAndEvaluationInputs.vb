@@ -509,9 +509,7 @@ Partial Public Class frmMain
     ''' Infinity or NaN rather than an exception.
     ''' </summary>
     Private Function Density(ByVal DrySoilWeight As Single, ByVal SoilVolume As Single) As Single
-        Dim MyDensity As Single
-        MyDensity = CSng(Math.Round(CDbl(DrySoilWeight / SoilVolume), 2))
-        Return MyDensity
+        Return CSng(Math.Round(CDbl(DrySoilWeight / SoilVolume), 2))
     End Function
 
     ''' <summary>
@@ -519,9 +517,7 @@ Partial Public Class frmMain
     ''' giving 0.43. Math.Round rounds midpoints to even.
     ''' </summary>
     Private Function Porosity(ByVal Density As Single, ByVal DensitySoildSubstance As Single) As Single
-        Dim MyPorosity As Single
-        MyPorosity = CSng(Math.Round(CDbl(1 - (Density / DensitySoildSubstance)), 2))
-        Return MyPorosity
+        Return CSng(Math.Round(CDbl(1 - (Density / DensitySoildSubstance)), 2))
     End Function
 
 #End Region

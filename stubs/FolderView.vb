@@ -475,7 +475,7 @@ Namespace Global.LogicNP.FolderViewControl
             If TreeView Is Nothing Then Return False
             Dim n As TreeNode = TreeView.SelectedNode
             While n IsNot Nothing
-                n = DirectCast(n, TreeNode).Parent
+                n = n.Parent
                 If n Is Me Then Return True
             End While
             Return False
