@@ -120,7 +120,7 @@ Public Class Charts
             .PeGrid.WorkingAxis = 0
             .PeString.YAxisLabel = "log 10 [K in cm/d]"
             .PeString.XAxisLabel = "pF [-]"
-            .PeGrid.Configure.ManualScaleControlY = 3
+            .PeGrid.Configure.ManualScaleControlY = ManualScaleControl.MinMax
             ' The log10 range -5 to 1 spans K from 0.00001 to 10 cm/d.
             .PeGrid.Configure.ManualMinY = -5
             .PeGrid.Configure.ManualMaxY = 1
@@ -144,10 +144,10 @@ Public Class Charts
             .PePlot.Methods(4) = 33
             If My.Settings.DotFormatLarge = False Then
                 .PeLegend.SubsetPointTypes(1) = PointType.DotSolid
-                .PePlot.Option.MinimumPointSize = 1
+                .PePlot.Option.MinimumPointSize = MinimumPointSize.Small
             Else
                 .PeLegend.SubsetPointTypes(1) = PointType.Dot
-                .PePlot.Option.MinimumPointSize = 3
+                .PePlot.Option.MinimumPointSize = MinimumPointSize.Large
             End If
             .PeLegend.SubsetPointTypes(2) = PointType.DotSolid
             .PeLegend.SubsetPointTypes(3) = PointType.DotSolid
@@ -278,7 +278,7 @@ Public Class Charts
             .PeGrid.WorkingAxis = 0
             .PeString.YAxisLabel = My.Resources.VolumetricWaterContent
             .PeString.XAxisLabel = "pF [-]"
-            .PeGrid.Configure.ManualScaleControlY = 3
+            .PeGrid.Configure.ManualScaleControlY = ManualScaleControl.MinMax
             .PeGrid.Configure.ManualMinY = 100
             .PeGrid.Configure.ManualMaxY = 0
             .PeData.AutoScaleData = False
@@ -301,10 +301,10 @@ Public Class Charts
             .PePlot.Methods(5) = SGraphPlottingMethods.PointsPlusLine
             If My.Settings.DotFormatLarge = False Then
                 .PeLegend.SubsetPointTypes(1) = PointType.DotSolid
-                .PePlot.Option.MinimumPointSize = 1
+                .PePlot.Option.MinimumPointSize = MinimumPointSize.Small
             Else
                 .PeLegend.SubsetPointTypes(1) = PointType.Dot
-                .PePlot.Option.MinimumPointSize = 3
+                .PePlot.Option.MinimumPointSize = MinimumPointSize.Large
             End If
             .PeLegend.SubsetPointTypes(2) = PointType.DotSolid
             .PeLegend.SubsetPointTypes(3) = PointType.DotSolid
@@ -444,7 +444,7 @@ Public Class Charts
             ' DayUnitX is 1/24/60 = 1/1440 day, about 0.000694. The initial time axis therefore
             ' spans one minute from the moment of formatting.
             .PeGrid.Configure.ManualMaxX = .PeGrid.Configure.ManualMinX + DayUnitX
-            .PeGrid.Configure.ManualScaleControlY = 0 
+            .PeGrid.Configure.ManualScaleControlY = ManualScaleControl.None
             .PeData.SubsetByPoint = False
             .PeData.AutoScaleData = False
             .PeData.NullDataValue = -99999
@@ -471,7 +471,7 @@ Public Class Charts
             .PeLegend.SubsetPointTypes(1 ) = PointType.Dot
             .PeColor.SubsetColors(0 ) = Color.FromArgb(255, 148, 134, 107)
             .PeColor.SubsetColors(1 ) = Color.FromArgb(255, 153, 153, 153)
-            .PePlot.Option.MinimumPointSize = 3
+            .PePlot.Option.MinimumPointSize = MinimumPointSize.Large
             .PeLegend.SimplePoint = True
             .PeLegend.SimpleLine = True
             .PeLegend.Style = LegendStyle.OneLine
@@ -552,7 +552,7 @@ Public Class Charts
             .PeGrid.Configure.ManualMinX = XDayUnitX
             ' This sets the same one-minute window starting now as on the weight chart.
             .PeGrid.Configure.ManualMaxX = .PeGrid.Configure.ManualMinX + DayUnitX
-            .PeGrid.Configure.ManualScaleControlY = 0 
+            .PeGrid.Configure.ManualScaleControlY = ManualScaleControl.None
             .PeData.NullDataValueX = -99999
             .PeData.NullDataValue = -99999
             .PeData.SubsetByPoint = False
@@ -649,7 +649,7 @@ Public Class Charts
             .PeColor.SubsetColors(5 ) = Color.FromArgb(255, 157, 181, 219)
             .PeColor.SubsetColors(6 ) = Color.FromArgb(255, 153, 153, 153)
             .PeColor.SubsetColors(7 ) = Color.FromArgb(255, 153, 153, 153)
-            .PePlot.Option.MinimumPointSize = 3
+            .PePlot.Option.MinimumPointSize = MinimumPointSize.Large
             .PeLegend.SimplePoint = True
             .PeLegend.SimpleLine = True
             .PeLegend.Style = LegendStyle.OneLine 
@@ -716,7 +716,7 @@ Public Class Charts
             .PeGrid.WorkingAxis = 0
             .PeString.YAxisLabel = "log 10 [K in cm/d]"
             .PeString.XAxisLabel = My.Resources.VolumetricWaterContent
-            .PeGrid.Configure.ManualScaleControlY = 3
+            .PeGrid.Configure.ManualScaleControlY = ManualScaleControl.MinMax
             .PeGrid.Configure.ManualMinY = -5
             .PeGrid.Configure.ManualMaxY = 1
             .PeString.SubsetLabels(0) = My.Resources.KTheta
@@ -741,10 +741,10 @@ Public Class Charts
             .PePlot.Methods(4) = 33
             If My.Settings.DotFormatLarge = False Then
                 .PeLegend.SubsetPointTypes(1) = PointType.DotSolid
-                .PePlot.Option.MinimumPointSize = 1
+                .PePlot.Option.MinimumPointSize = MinimumPointSize.Small
             Else
                 .PeLegend.SubsetPointTypes(1) = PointType.Dot
-                .PePlot.Option.MinimumPointSize = 3
+                .PePlot.Option.MinimumPointSize = MinimumPointSize.Large
             End If
             .PeLegend.SubsetPointTypes(2) = PointType.DotSolid
             .PeLegend.SubsetPointTypes(3) = PointType.DotSolid

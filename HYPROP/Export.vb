@@ -151,7 +151,7 @@ Public Class Export
                 dataset.Tables.Add(SQLTable)
 
                 Dim xps As New VM.xPort.Style("Zahl" + SQLTable.TableName, SQLTable.TableName, 0, 1, SQLTable.Rows.Count - 1, SQLTable.Columns.Count - 1)
-                xps.FormatIndex = 2
+                xps.FormatIndex = VM.xPort.Style.xpFormat.Number2
 
 
                 xp.Styles.Add(xps)
@@ -175,15 +175,15 @@ Public Class Export
                         DirectoryPath = Replace(Path, "csv", "xls")
                         If Not (System.IO.Directory.Exists(DirectoryPath)) Then System.IO.Directory.CreateDirectory(DirectoryPath)
                         ' Removing "_*" turns a pattern like "Site_*.csv" into "Site.xls".
-                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "xls"), 8, True, True)
+                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "xls"), VM.xPort.xpOutputFormat.xpFormattedXLS, True, True)
                     Case "XLSX"
                         DirectoryPath = Replace(Path, "csv", "xlsx")
                         If Not (System.IO.Directory.Exists(DirectoryPath)) Then System.IO.Directory.CreateDirectory(DirectoryPath)
-                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "xlsx"), 2048, True, True)
+                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "xlsx"), VM.xPort.xpOutputFormat.xpXLSX, True, True)
                     Case "HTML"
                         DirectoryPath = Replace(Path, "csv", "HTML")
                         If Not (System.IO.Directory.Exists(DirectoryPath)) Then System.IO.Directory.CreateDirectory(DirectoryPath)
-                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "html"), 32, True, True)
+                        xp.Export(dataset, DirectoryPath + Replace(Replace(schedulename, "_*", ""), "csv", "html"), VM.xPort.xpOutputFormat.xpHTMLTable, True, True)
                 End Select
             Next
 

@@ -218,7 +218,7 @@ Partial Public Class frmMain
                 ' bad row remain written to Data.
                 ShowWaitForm.Abort()
 
-                MsgBox(Replace(My.Resources.PleaseInsertaValueForFittingParameter, "<NAME>", r.Cells(1).Value), 0 & 16)
+                MsgBox(Replace(My.Resources.PleaseInsertaValueForFittingParameter, "<NAME>", r.Cells(1).Value), MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
                 Return False
             End If
 
@@ -271,7 +271,7 @@ Partial Public Class frmMain
             If Not IsNumeric(r.Cells(2).Value) And IIf(r.Cells(0).Value = 1 Or r.Cells(0).Value = True, 1, 0) = 0 Then
                 r.Cells(2).Selected = True
                 ShowWaitForm.Abort()
-                MsgBox(Replace(My.Resources.PleaseInsertaValueForFittingParameter, "<NAME>", r.Cells(1).Value), 0 & 16)
+                MsgBox(Replace(My.Resources.PleaseInsertaValueForFittingParameter, "<NAME>", r.Cells(1).Value), MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
                 Return False
             End If
 

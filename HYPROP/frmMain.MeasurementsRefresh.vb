@@ -276,8 +276,8 @@ Partial Public Class frmMain
 
                 FormatTensionGraph.PeData.Y(6, i) = -1 * (hd.OUTINTERPOL(i, 1)) * 0.981
                 FormatTensionGraph.PeData.Y(7, i) = -1 * (hd.OUTINTERPOL(i, 2)) * 0.981
-                FormatTensionGraph.PePlot.PointTypes(6, i) = 2
-                FormatTensionGraph.PePlot.PointTypes(7, i) = 2
+                FormatTensionGraph.PePlot.PointTypes(6, i) = PointType.Dot
+                FormatTensionGraph.PePlot.PointTypes(7, i) = PointType.Dot
 
                 If hd.UseAirEntryPoint = True Then
                     ' The marker is set only when a grid time equals the bubble point time
@@ -287,7 +287,7 @@ Partial Public Class frmMain
                         ' The stored bubble point is multiplied by 1000. For example, 0.05 is
                         ' drawn at 50.
                         FormatTensionGraph.PeData.Y(0, i) = hd.BubbelPointBottom * 1000
-                        FormatTensionGraph.PePlot.PointTypes(0, i) = 3
+                        FormatTensionGraph.PePlot.PointTypes(0, i) = PointType.DotSolid
                         bubblePointBottomReached = True
 
                     Else
@@ -302,7 +302,7 @@ Partial Public Class frmMain
                     End If
                     If DateTime.Compare(hd.TensionTopBubblePoint, actuallDateTime.AddSeconds(hd.OUTINTERPOL(i, 0) * 86400)) = 0 Then
                         FormatTensionGraph.PeData.Y(1, i) = hd.BubbelPointTop * 1000
-                        FormatTensionGraph.PePlot.PointTypes(1, i) = 3
+                        FormatTensionGraph.PePlot.PointTypes(1, i) = PointType.DotSolid
                         bubblePointTopReached = True
                     Else
                         If hd.StopCalculationTop.ToOADate <= actuallDateTime.AddSeconds(hd.OUTINTERPOL(i, 0) * 86400).ToOADate Then
@@ -322,12 +322,12 @@ Partial Public Class frmMain
             If Data.UseAirEntryPoint = True Then
                 If bubblePointBottomReached = False And Data.UseAirEntryPoint = True Then
                     FormatTensionGraph.PeData.Y(0, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = hd.BubbelPointBottom * 1000
-                    FormatTensionGraph.PePlot.PointTypes(0, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = 3
+                    FormatTensionGraph.PePlot.PointTypes(0, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = PointType.DotSolid
                     FormatTensionGraph.PeData.Xii(0, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = hd.TensionBottomBubblePoint.ToOADate
                 End If
                 If bubblePointTopReached = False And Data.UseAirEntryPoint = True Then
                     FormatTensionGraph.PeData.Y(1, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = hd.BubbelPointTop * 1000
-                    FormatTensionGraph.PePlot.PointTypes(1, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = 3
+                    FormatTensionGraph.PePlot.PointTypes(1, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = PointType.DotSolid
                     FormatTensionGraph.PeData.Xii(1, CInt(hd.OUTINTERPOL.Length / 4 - 1)) = hd.TensionTopBubblePoint.ToOADate
                 End If
             End If
@@ -415,7 +415,7 @@ Partial Public Class frmMain
 
                 FormatScalesGraph.PeData.Xii(1, i) = actuallDateTime.AddSeconds(hd.OUTINTERPOL(i, 0) * 86400).ToOADate
                 FormatScalesGraph.PeData.Y(1, i) = hd.OUTINTERPOL(i, 3)
-                FormatScalesGraph.PePlot.PointTypes(1, i) = 2
+                FormatScalesGraph.PePlot.PointTypes(1, i) = PointType.Dot
 
 
             Next
