@@ -161,9 +161,6 @@ Partial Public Class frmMain
 
             bool = UpdateFitting(fit)
         End If
-        ' ValidateReadFitting may already have aborted this thread when it rejected a row.
-        ShowWaitForm.Abort()
-
         ' hd is marked unsaved only when bool is False; hdi and fit are marked whenever they are
         ' present.
         If Not hd Is Nothing And bool = False Then
@@ -177,6 +174,7 @@ Partial Public Class frmMain
             SaveStatusChanged(fit)
         End If
         Finally
+        ' ValidateReadFitting may already have aborted this thread when it rejected a row.
         ShowWaitForm.Abort()
         sender.Enabled = True
 

@@ -127,9 +127,6 @@ Partial Public Class frmMain
         mnuSave.Enabled = True
         temp.Soilsamplering_Weight = txtSoilsamplering_Weight.Text
 
-        ' The error icon on the box is cleared as soon as a non-empty value is accepted.
-        ErrorProvider.SetError(txtSoilsamplering_Weight, "")
-
         Measurement_OutOfDate(hd)
       End If
 
