@@ -19,8 +19,7 @@ Partial Public Class frmMain
             ' holds three values per row.
             RetentionResultCurve1.PeData.Points = Data.EVATH.Length / 2
         ElseIf Not Data.EVATH Is Nothing Then
-            ' IIf compares row counts and then sizes the chart from the
-            ' chosen array's rows.
+            ' IIf compares row counts and then sizes the chart from the chosen array's rows.
             RetentionResultCurve1.PeData.Points = IIf((Data.EVATH.Length / 2 > Data.EVATH_MAN.Length / 3), Data.EVATH.Length / 2, Data.EVATH_MAN.Length / 3)
         End If
 

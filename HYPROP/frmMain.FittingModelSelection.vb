@@ -517,8 +517,8 @@ Partial Public Class frmMain
             Dim blnFittingOutOfDate As Boolean = False
             If fit IsNot Nothing Then 'Fitting Tool not Evaluation tool
                 Fitting_OutOfDate(fit)
-                ' wk turning zero or nonzero marks the fit as out of date. In that case the conductivity rows
-                ' are not restored below.
+                ' wk turning zero or nonzero marks the fit as out of date. In that case the
+                ' conductivity rows are not restored below.
                 If blnOldFit <> (fit.wk <> 0) Then blnFittingOutOfDate = True
             Else
                 If TypeOf hdib Is HypropData Then

@@ -403,8 +403,8 @@ Partial Public Class frmMain
 
         Next
 
-        ' Points from Weight.Length + 1 up to and including Points are set to -99999, so weight
-        ' points left over from longer data are not drawn.
+        ' Points from Weight.Length + 1 up to the last one are set to -99999, so weight points
+        ' left over from longer data are not drawn.
         For i As Integer = hd.Weight.Length + 1 To FormatScalesGraph.PeData.Points - 1
             FormatScalesGraph.PeData.Xii(0, i) = -99999
             FormatScalesGraph.PeData.Y(0, i) = -99999
