@@ -215,7 +215,7 @@ Public Class HypropData
             'loading data
             Dim data As HypropData
             Using stream As New FileStream(File, FileMode.Open)
-                Dim formatter As New Binary.BinaryFormatter
+                Dim formatter As New Binary.BinaryFormatter With {.Binder = New HypropSerializationBinder}
                 data = formatter.Deserialize(stream)
             End Using
             data.FileName = File
@@ -438,7 +438,7 @@ Public Class FittingData
             'loading data
             Dim data As FittingData
             Using stream As New FileStream(File, FileMode.Open)
-                Dim formatter As New Binary.BinaryFormatter
+                Dim formatter As New Binary.BinaryFormatter With {.Binder = New HypropSerializationBinder}
                 data = formatter.Deserialize(stream)
             End Using
             data.FileName = File

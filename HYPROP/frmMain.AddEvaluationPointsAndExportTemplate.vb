@@ -444,7 +444,7 @@ Public Class ExportTemplate
         Dim fs As New FileStream(File, FileMode.Open)
         Dim hr As ExportTemplate
         Try
-            Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New HypropSerializationBinder}
             hr = DirectCast(f.Deserialize(fs), ExportTemplate)
         Finally
             fs.Close()

@@ -529,7 +529,7 @@ Public Class HypropDataIteration
         Try
 
             aFileStream = New FileStream(File, FileMode.Open)
-            B = New BinaryFormatter
+            B = New BinaryFormatter With {.Binder = New HypropSerializationBinder}
             H = DirectCast(B.Deserialize(aFileStream), HypropDataIteration)
             aFileStream.Close()
             H.FileName = File

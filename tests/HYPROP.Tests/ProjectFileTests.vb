@@ -20,4 +20,15 @@ Public Class ProjectFileTests
         Assert.True(Back.IsSaved)
     End Sub
 
+    <Fact>
+    Public Sub TemplateHoldingATypeOutsideTheProgramIsRefused()
+        Dim Template As New ExportTemplate With {.Name = "Foreign", .gridViewExportAddRetention = {New Rows With {.Cell1 = New Version(1, 8)}}}
+        Dim File As String = Path.Combine(Path.GetTempPath(), "foreign.config")
+        Using Stream As New FileStream(File, FileMode.Create)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(Stream, Template)
+        End Using
+
+        Assert.Throws(Of Runtime.Serialization.SerializationException)(Function() ExportTemplate.Load(File))
+    End Sub
+
 End Class
