@@ -420,6 +420,9 @@ Partial Public Class frmMain
         Dim oD As IO.DirectoryInfo
         Dim oReader As StreamReader
 
+        ' A missing share file or a project that fails ends the run with a message, and the lines
+        ' after the Try give back the menu item and the cursor.
+        Try
         oReader = New StreamReader("U:\Produkte\ELDANOR Soil Lab Services\Messdaten\Trockengewichte Bodenproben.csv")
         Dim strCSVWeight() As String = Split(oReader.ReadToEnd(), vbNewLine)
         oReader.Close()
@@ -523,6 +526,10 @@ Partial Public Class frmMain
 
         Next
 
+        Catch ex As Exception
+            If oReader IsNot Nothing Then oReader.Close()
+            MsgBox("Fehler: " & vbNewLine & ex.ToString)
+        End Try
 
         CType(sender, ToolStripMenuItem).Enabled = True
         Me.Cursor = Cursors.Default
