@@ -196,7 +196,7 @@ Public Class Export
 
     'Der eigentliche parsende Teil
     'Regexpattern: Felder, optional durch Anführungszeichen umgeben, durch Semikolon getrennt
-    'dabei beliebig viele Semikolons ueberspringbar f. leere Felder
+    'dabei werden leere Felder zwischen Semikolons als leere Werte gelesen
     'Gefundenen Rohdaten werden in ihr endgueltiges Format gewandelt
     'Es werden erst alle Datenzeilen geparst und dann der Maximalwert der Spaltenzahl fuer die Normierung der Schemata ermittelt
     Public Shared Function ParseCSV(ByVal inputString As String, ByVal CSVSeperator As Char, Name As String) As DataTable
@@ -212,10 +212,10 @@ Public Class Export
         Dim containerarray As Array
 
 
-        ' A field needs at least one character, so empty fields between separators produce no
-        ' match and later values shift left: "a;;c" gives the row a, c. A blank line yields no
-        ' row.
-        Dim r As New Regex("((?<field>[^""" + CSVSeperator + "\r\n]+)|""(?<field>([^""]|"""")+)"")(" + CSVSeperator + "|(?<rowbreak>\r\n|\n|$))")
+        ' An empty field after a separator, or one that opens a line, matches as an empty value,
+        ' so "a;;c" gives the row a, "", c and later values keep their columns. A blank line yields
+        ' no row.
+        Dim r As New Regex("((?<field>[^""" + CSVSeperator + "\r\n]+)|""(?<field>([^""]|"""")+)""|(?<=" + CSVSeperator + ")|(?<=^|\n)(?=" + CSVSeperator + "))(" + CSVSeperator + "|(?<rowbreak>\r\n|\n|$))")
 
         fields = New ArrayList
         Dim rows As New ArrayList
@@ -235,11 +235,9 @@ Public Class Export
             '"haben wir wohl ein Feld identifiziert, wenn vorhanden ohne die Umgebenden Anfuehrungszeichen
             rowbreak = tmpMatch.Result("${rowbreak}")           'Zeilenumbruch, falls vorhanden
 
-            'Wurde ein Feldtext identifiziert, wird dieser gemaess CSV-Quoting ausgelesen
-            If fieldtext.Length > 0 Then
-                fields.Add(fieldtext)
-                rowcolumns += 1
-            End If
+            'Der Feldtext wird gemaess CSV-Quoting ausgelesen, ein leeres Feld als leerer Wert
+            fields.Add(fieldtext)
+            rowcolumns += 1
 
             If rowbreak.Length > 0 Then
                 rows.Add(fields.ToArray)                 'Die gelesene Schemata-Zeile wird der Schemata-Liste angehaengt
