@@ -128,19 +128,22 @@ Partial Public Class frmMain
 
 
         ' Conductivity rows also hold log10 tension. The result is log10 K (column 2),
-        ' interpolated linearly in log10 tension and shown with "#0.000". This grid compares the
-        ' cell value as is, without the separator replacement done for retention.
+        ' interpolated linearly in log10 tension and shown with "#0.000". The cell value takes the
+        ' same separator replacement as retention.
         For Each cv As DataGridViewRow In gridViewExportAddConductivity.Rows
+            If IsNumeric((cv.Cells(0).Value)) Then
+                cvtmp = CSng(Replace(Replace(cv.Cells(0).Value, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator), ",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
+            End If
             For n As Integer = 0 To aktobj.HYDF.Length / 4 - 1
 
                 If IsNumeric((cv.Cells(0).Value)) Then
-                    If Math.Log10(aktobj.HYDF(n, 0)) = cv.Cells(0).Value Then
+                    If Math.Log10(aktobj.HYDF(n, 0)) = cvtmp Then
                         cv.Cells(1).Value = Math.Log10(aktobj.HYDF(n, 2))
                         Exit For
-                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso Math.Log10(aktobj.HYDF(n + 1, 0)) = cv.Cells(0).Value Then
+                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso Math.Log10(aktobj.HYDF(n + 1, 0)) = cvtmp Then
                         cv.Cells(1).Value = Math.Log10(aktobj.HYDF(n + 1, 2))
                         Exit For
-                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso Math.Log10(aktobj.HYDF(n, 0)) < cv.Cells(0).Value AndAlso Math.Log10(aktobj.HYDF(n + 1, 0)) > cv.Cells(0).Value Then
+                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso Math.Log10(aktobj.HYDF(n, 0)) < cvtmp AndAlso Math.Log10(aktobj.HYDF(n + 1, 0)) > cvtmp Then
                         ' Here tmpvala is the slope and tmpvalm the intercept, the reverse of the
                         ' retention block.
                         Dim tmpvalm, tmpvala As Single
@@ -151,7 +154,7 @@ Partial Public Class frmMain
 
                         tmpvalm = Math.Log10(aktobj.HYDF(n, 2)) - tmpvala * Math.Log10(aktobj.HYDF(n, 0))
 
-                        cv.Cells(1).Value = Format(tmpvala * cv.Cells(0).Value + tmpvalm, "#0.000")
+                        cv.Cells(1).Value = Format(tmpvala * cvtmp + tmpvalm, "#0.000")
                         Exit For
                     End If
                 End If
@@ -163,23 +166,26 @@ Partial Public Class frmMain
         ' test expects column 1 to fall from row to row. For example, 40 % at log K -1 and 30 % at
         ' log K -3 give slope 0.2 and intercept -9, so 35 % yields -2.000.
         For Each cv As DataGridViewRow In gridViewExportAddThetaK.Rows
+            If IsNumeric((cv.Cells(0).Value)) Then
+                cvtmp = CSng(Replace(Replace(cv.Cells(0).Value, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator), ",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
+            End If
             For n As Integer = 0 To aktobj.HYDF.Length / 4 - 1
                 If IsNumeric((cv.Cells(0).Value)) Then
-                    If aktobj.HYDF(n, 1) * 100 = CSng(cv.Cells(0).Value) Then
+                    If aktobj.HYDF(n, 1) * 100 = cvtmp Then
 
                         cv.Cells(1).Value = Math.Log10(aktobj.HYDF(n, 2))
                         Exit For
-                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso aktobj.HYDF(n + 1, 1) * 100 = CSng(cv.Cells(0).Value) Then
+                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso aktobj.HYDF(n + 1, 1) * 100 = cvtmp Then
                         cv.Cells(1).Value = Math.Log10(aktobj.HYDF(n + 1, 2))
                         Exit For
-                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso aktobj.HYDF(n, 1) * 100 > CSng(cv.Cells(0).Value) AndAlso aktobj.HYDF(n + 1, 1) * 100 < CSng(cv.Cells(0).Value) Then
+                    ElseIf n + 1 <= aktobj.HYDF.Length / 4 - 1 AndAlso aktobj.HYDF(n, 1) * 100 > cvtmp AndAlso aktobj.HYDF(n + 1, 1) * 100 < cvtmp Then
                         Dim tmpvalm, tmpvala As Single
 
                         tmpvala = Math.Log10(aktobj.HYDF(n, 2)) - Math.Log10(aktobj.HYDF(n + 1, 2))
                         tmpvala = tmpvala / (aktobj.HYDF(n, 1) * 100 - aktobj.HYDF(n + 1, 1) * 100)
                         tmpvalm = Math.Log10(aktobj.HYDF(n, 2)) - tmpvala * aktobj.HYDF(n, 1) * 100
 
-                        cv.Cells(1).Value = Format(tmpvala * CSng(cv.Cells(0).Value) + tmpvalm, "#0.000")
+                        cv.Cells(1).Value = Format(tmpvala * cvtmp + tmpvalm, "#0.000")
                         Exit For
                     End If
                 End If
@@ -271,7 +277,7 @@ Partial Public Class frmMain
                 End If
             Next
 
-            If Not hypdite Is Nothing Then
+            If Not hypdite.HypropData Is Nothing Then
                 hdi = hypdite
 
                 ' The first loaded dataset becomes the one shown.
