@@ -19,11 +19,11 @@ Partial Public Class frmMain
 
         ' restore windows position if window visible on desktop
 
-        Dim pos As Point = New Point(0, 0)
+        Dim pos As Point = My.Settings.WindowLocation
         Dim blnOnscreen As Boolean
 
         ' check if valid coordinates are stored
-        If pos.X = -1 And pos.Y = 1 Then
+        If pos.X = -1 And pos.Y = -1 Then
             Return
         End If
 
@@ -428,6 +428,12 @@ Partial Public Class frmMain
         My.Settings.ErrorOpenFile = False
 
         My.Settings.WindowState = Me.WindowState()
+        ' Position and size are kept only from a normal window, so a maximized or minimized close
+        ' leaves the last normal ones for the next start.
+        If Me.WindowState = FormWindowState.Normal Then
+            My.Settings.WindowLocation = Me.Location
+            My.Settings.WindowSize = Me.Size
+        End If
         My.Settings.Save()
     End Sub
 
