@@ -213,7 +213,10 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            ' The water content could not be worked out, so fitting stays off and the user is told.
+            cmdFitting.Enabled = False
+            cmdFitting2.Enabled = False
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
