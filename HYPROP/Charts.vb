@@ -279,8 +279,8 @@ Public Class Charts
             .PeString.YAxisLabel = My.Resources.VolumetricWaterContent
             .PeString.XAxisLabel = "pF [-]"
             .PeGrid.Configure.ManualScaleControlY = ManualScaleControl.MinMax
-            .PeGrid.Configure.ManualMinY = 100
-            .PeGrid.Configure.ManualMaxY = 0
+            .PeGrid.Configure.ManualMinY = 0
+            .PeGrid.Configure.ManualMaxY = 100
             .PeData.AutoScaleData = False
             .PeString.SubsetLabels(0) = "function"
             .PeString.SubsetLabels(1) = "data"
