@@ -357,6 +357,8 @@ Partial Public Class frmMain
         ' Each row is: running number; sample name; first note value; iteration name ("-" for a
         ' single .bhd file); number of EVATH_MAN rows. Only .bhd and .bhdi extensions are read.
         Log = ""
+        ' A missing share folder or an unreadable file ends the run with a message.
+        Try
         For Each FileInfo In directory.GetFiles
             Filename = FileInfo.Extension
 
@@ -404,6 +406,9 @@ Partial Public Class frmMain
                 Next
             End If
         Next
+        Catch ex As Exception
+            MsgBox("Fehler: " & vbNewLine & ex.ToString)
+        End Try
     End Sub
 
     Private Sub mnuSoillabIteration_Click(sender As System.Object, e As System.EventArgs) Handles mnuSoillabIteration.Click
@@ -411,6 +416,8 @@ Partial Public Class frmMain
         Dim NotLoaded As String = ""
         Dim iteration As String = "U:\Produkte\ELDANOR Soil Lab Services\Messdaten\HYPROP\Auswertungen\Iteration"
 
+        ' A missing share file ends the run with a message.
+        Try
         If path IsNot Nothing Then
             ' Encoding.Default reads the log in the system ANSI code page.
             Dim reader1 As New IO.StreamReader("U:\Produkte\ELDANOR Soil Lab Services\Dokumente\AA-091214-Eingangsprotokoll.csv", System.Text.Encoding.Default)
@@ -458,6 +465,9 @@ Partial Public Class frmMain
 
             Next
         End If
+        Catch ex As Exception
+            MsgBox("Fehler: " & vbNewLine & ex.ToString)
+        End Try
     End Sub
 
     Private Sub mnuImportSampleRingSoilWeight_Click(sender As System.Object, e As System.EventArgs) Handles mnuImportSampleRingSoilWeight.Click
