@@ -10,9 +10,9 @@ Public Class HypropSerializationBinder
 
     Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
         Dim Own As Reflection.Assembly = GetType(HypropSerializationBinder).Assembly
-        If New Reflection.AssemblyName(assemblyName).Name = Own.GetName().Name AndAlso Own.GetType(typeName) IsNot Nothing Then
-            Return Own.GetType(typeName)
-        End If
+        Dim Found As Type = Nothing
+        If New Reflection.AssemblyName(assemblyName).Name = Own.GetName().Name Then Found = Own.GetType(typeName)
+        If Found IsNot Nothing Then Return Found
         Throw New SerializationException("The file holds the type '" & typeName & "', which no HYPROP file contains.")
     End Function
 
